@@ -17,9 +17,9 @@ Public Class frmDriverEdit
     Dim appId As String = "YOUR_APP_ID"
     Dim apiKey As String = "YOUR_API_KEY"
     Dim secretKey As String = "YOUR_SECRET_KEY"
-    Dim tokenUrl As String = "https://aip.baidubce.com/oauth/2.0/token"
-    Dim drivingLicenseUrl As String = "https://aip.baidubce.com/rest/2.0/ocr/v1/driving_license"
-    Dim bankCardUrl As String = "https://aip.baidubce.com/rest/2.0/ocr/v1/bankcard"
+    Dim tokenUrl As String = CommonHelper.GetGmConfig(GmConfig.ocr_api) & "/oauth/2.0/token"
+    Dim drivingLicenseUrl As String = CommonHelper.GetGmConfig(GmConfig.ocr_api) & "/rest/2.0/ocr/v1/driving_license"
+    Dim bankCardUrl As String = CommonHelper.GetGmConfig(GmConfig.ocr_api) & "/rest/2.0/ocr/v1/bankcard"
 
     ''' <summary>
     ''' getAtt must run before the row check below, or dsAtt is still Nothing; the first row shown

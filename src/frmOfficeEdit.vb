@@ -42,7 +42,7 @@ Public Class frmOfficeEdit
             drTmp("GROUP_ID") = Val(MyGroupID)
             drTmp("DO") = "add"
         Else
-            Dim url As New Uri("https://tms.example/tms/server/client/baodao.php?fun=getOfficeDetail&id=" + id)
+            Dim url As New Uri(CommonHelper.GetGmConfig(GmConfig.baidu_api).Replace("baiduApi.php", "baodao.php") + "?fun=getOfficeDetail&id=" + id)
             Dim http As HttpWebRequest = WebRequest.CreateDefault(url)
             http.Method = "GET"
             Dim response As HttpWebResponse = http.GetResponse
@@ -79,7 +79,7 @@ Public Class frmOfficeEdit
         dtStaff.Columns.Add("B_DIAODU")
         dtStaff.Columns.Add("B_XIANCHANG")
 
-        Dim urlYonghu As New Uri("https://tms.example/tms/server/client/baodao.php?fun=getCheguanAndDiaodu&groupId=" + MyGroupID)
+        Dim urlYonghu As New Uri(CommonHelper.GetGmConfig(GmConfig.baidu_api).Replace("baiduApi.php", "baodao.php") + "?fun=getCheguanAndDiaodu&groupId=" + MyGroupID)
         Dim httpYonghu As HttpWebRequest = WebRequest.CreateDefault(urlYonghu)
         httpYonghu.Method = "GET"
         Dim responseYonghu As HttpWebResponse = httpYonghu.GetResponse
@@ -129,7 +129,7 @@ Public Class frmOfficeEdit
         Dim dataMarried As String = JsonConvert.SerializeObject(ds, setting)
 
         Dim postData As String = dataMarried
-        Dim url As String = "https://tms.example/tms/server/client/baodao.php?fun=updateOffice"
+        Dim url As String = CommonHelper.GetGmConfig(GmConfig.baidu_api).Replace("baiduApi.php", "baodao.php") + "?fun=updateOffice"
         Dim http As HttpWebRequest = DirectCast(WebRequest.Create(url), HttpWebRequest)
         Dim byteData As Byte() = System.Text.Encoding.UTF8.GetBytes(postData)
         Dim postStream As Stream = Nothing

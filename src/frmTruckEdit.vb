@@ -55,11 +55,11 @@ Partial Public Class frmTruckEdit
     Private apiKey As String = "YOUR_API_KEY"
     Private secretKey As String = "YOUR_SECRET_KEY"
     ''' <summary>
-    ''' Both endpoints are fixed per form instance, so pointing the form at a different service host
-    ''' means changing these initialisers.
+    ''' Both endpoints are read once per form instance from the ocr_api setting (the service's base
+    ''' address); only the path parts are fixed here.
     ''' </summary>
-    Private tokenUrl As String = "https://aip.baidubce.com/oauth/2.0/token"
-    Private vehicleLicenseUrl As String = "https://aip.baidubce.com/rest/2.0/ocr/v1/vehicle_license"
+    Private tokenUrl As String = QUANEREL.Common.CommonHelper.GetGmConfig(QUANEREL.Common.GmConfig.ocr_api) & "/oauth/2.0/token"
+    Private vehicleLicenseUrl As String = QUANEREL.Common.CommonHelper.GetGmConfig(QUANEREL.Common.GmConfig.ocr_api) & "/rest/2.0/ocr/v1/vehicle_license"
 
     ''' <summary>
     ''' InitializeComponent must run before any control field is read, since every WithEvents field

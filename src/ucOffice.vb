@@ -27,7 +27,7 @@ Public Class ucOffice
     Private Sub LoadData()
         ' Clearing first stops a refresh from appending duplicate rows to the bound table.
         dt.Clear()
-        Dim strUrl As String = "https://www.tms-host.example/tms/server/client/baodao.php?fun=getOfficeList&groupId=" + MyGroupID
+        Dim strUrl As String = CommonHelper.GetGmConfig(GmConfig.baidu_api).Replace("baiduApi.php", "baodao.php") + "?fun=getOfficeList&groupId=" + MyGroupID
         Dim reqUri As Uri = New Uri(strUrl)
 
         Dim req As HttpWebRequest = WebRequest.CreateDefault(reqUri)
@@ -85,7 +85,7 @@ Public Class ucOffice
         Dim dr = CommonHelper.GetSelectDataRow(grdList)
         If dr Is Nothing Then Exit Sub
         If MessageBox.Show("确定删除吗？", "提示", MessageBoxButtons.OKCancel, MessageBoxIcon.Warning) <> Windows.Forms.DialogResult.OK Then Exit Sub
-        Dim strUrl As String = "https://www.tms-host.example/tms/server/client/baodao.php?fun=delOffice&id=" + dr("ID").ToString
+        Dim strUrl As String = CommonHelper.GetGmConfig(GmConfig.baidu_api).Replace("baiduApi.php", "baodao.php") + "?fun=delOffice&id=" + dr("ID").ToString
         Dim reqUri As Uri = New Uri(strUrl)
 
         Dim req As HttpWebRequest = WebRequest.CreateDefault(reqUri)
@@ -111,7 +111,7 @@ Public Class ucOffice
         Dim href As String = "&id=" + id + "&officeName=" + sOfficeName + "&coor=" + baidu_coor
         href = HttpUtility.UrlEncode(href)
         href = Convert.ToBase64String(Encoding.UTF8.GetBytes(href))
-        Dim str As String = "https://www.tms-host.example/tms/server/client/baiduCoor.htm?para=" + href
+        Dim str As String = CommonHelper.GetGmConfig(GmConfig.baidu_api).Replace("baiduApi.php", "baiduCoor.htm") + "?para=" + href
         Process.Start(str)
     End Sub
 End Class

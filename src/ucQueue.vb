@@ -27,7 +27,7 @@ Public Class ucQueue
         ' With no group ID the office list stays empty, so refresh can only show the alert.
         If MyGroupID = "" Then Return
 
-        Dim MyUrl As New Uri("https://www.tms-server.example/tms/server/client/baodao.php?fun=getOfficeList&groupId=" & MyGroupID)
+        Dim MyUrl As New Uri(QUANEREL.Common.CommonHelper.GetGmConfig(QUANEREL.Common.GmConfig.baidu_api).Replace("baiduApi.php", "baodao.php") & "?fun=getOfficeList&groupId=" & MyGroupID)
         Dim MyWebRequest As Net.HttpWebRequest = Net.WebRequest.CreateDefault(MyUrl)
         MyWebRequest.Method = "GET"
         Dim MyWebResponse As Net.HttpWebResponse = MyWebRequest.GetResponse()
@@ -67,7 +67,7 @@ Public Class ucQueue
 
         Dim OfficeId As String = edtOffice.EditValue.ToString
 
-        Dim MyUrl As New Uri("https://www.tms-server.example/tms/server/client/baodao.php?fun=getBaodaoTMS&officeId=" & OfficeId)
+        Dim MyUrl As New Uri(QUANEREL.Common.CommonHelper.GetGmConfig(QUANEREL.Common.GmConfig.baidu_api).Replace("baiduApi.php", "baodao.php") & "?fun=getBaodaoTMS&officeId=" & OfficeId)
         Dim MyWebRequest As Net.HttpWebRequest = Net.WebRequest.CreateDefault(MyUrl)
         MyWebRequest.Method = "GET"
         Dim MyWebResponse As Net.HttpWebResponse = MyWebRequest.GetResponse()

@@ -1,0 +1,7 @@
+Namespace Global.TMS.GUI.Control
+
+    Public Class CAddButton
+        Inherits CButton
+    End Class
+
+End Namespace

@@ -1,0 +1,7 @@
+Namespace Global.TMS.GUI.Control
+
+    Public Class CDeleteButton
+        Inherits CButton
+    End Class
+
+End Namespace

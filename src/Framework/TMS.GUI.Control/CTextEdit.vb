@@ -1,0 +1,7 @@
+Namespace Global.TMS.GUI.Control
+
+    Public Class CTextEdit
+        Inherits DevExpress.XtraEditors.TextEdit
+    End Class
+
+End Namespace
