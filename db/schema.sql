@@ -113,3 +113,12 @@ CREATE TABLE SYS_SEARCH (
   EDIT_TYPE varchar(10) NOT NULL DEFAULT 'string', OPERATOR varchar(10) NOT NULL DEFAULT 'like',
   PRIMARY KEY (BIZ_TYPE, SEQ_NO)
 ) DEFAULT CHARSET=utf8mb4;
+
+-- Report templates that frmReportSelect offers per SOURCE_NAME: the record is read from TABLE_NAME by KEY_FIELD,
+-- and each {FIELD} of TEMPLATE is replaced by that field's value; the first line is the title.
+DROP TABLE IF EXISTS SYS_REPORT;
+CREATE TABLE SYS_REPORT (
+  REPORT_ID int NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  SOURCE_NAME varchar(50) NOT NULL, REPORT_NAME varchar(100) NOT NULL,
+  TABLE_NAME varchar(50) NOT NULL, KEY_FIELD varchar(50) NOT NULL, TEMPLATE text NOT NULL
+) DEFAULT CHARSET=utf8mb4;

@@ -180,3 +180,7 @@ INSERT INTO SYS_SEARCH (BIZ_TYPE, SEQ_NO, TITLE, FIELD_NAME, EDIT_TYPE, OPERATOR
 ('培训记录', 2, '培训内容', 'TRAINING_CONTENT', 'string', 'like'),
 ('公务车登记', 1, '车牌', 'CAR_NO', 'string', 'like'),
 ('公务车登记', 2, '车型', 'MODEL', 'string', 'like');
+
+INSERT INTO SYS_REPORT (SOURCE_NAME, REPORT_NAME, TABLE_NAME, KEY_FIELD, TEMPLATE) VALUES
+('交通事故', '交通事故登记表', 'IFM_ACCIDENT', 'ACCIDENT_ID', '交通事故登记表\n事故日期：{HAPPEN_DATE}\n我方车号：{ME_TRUCK_NO}    我方姓名：{ME_DRIVER}\n事故地点：{HAPPEN_LOCATION}\n事故原因：{ACCIDENT_REASON}\n责任划分：{RESPONSIBILITY}\n对方车号：{OPP_TRUCK_NO}    对方姓名：{OPP_DRIVER}    对方电话：{OPP_TEL}\n保险公司：{INSURANCE_COMPANY}    报案号：{BAOAN_NO}\n事故金额：{AMOUNT}    处理状态：{SOLVE_STATUS}\n备注：{REMARK}'),
+('违章记录', '违章处理单', 'IFM_VIOLATION', 'VIOLATION_ID', '违章处理单\n决定书编号：{DECISION_NO}\n车牌号：{TRUCK_NO}    驾驶员：{DRIVER}\n违法时间：{VIOLATION_DATE}    违法地址：{VIOLATION_LOCATION}\n违法行为：{VIOLATION_BEHAVIOR}\n处罚结果：{PUNISH}    扣分：{SCORE}\n是否处理：{B_SOLVE}    处理日期：{SOLVE_DATE}\n备注：{REMARK}');

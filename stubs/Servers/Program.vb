@@ -10,32 +10,39 @@ Module Program
         listener.Start()
         Console.WriteLine("Listening on http://127.0.0.1:" & port & "/, data " & TmsServer.DataFile)
         Do
-            Dim c = listener.GetContext()
-            Dim type = "application/json; charset=utf-8", answer As String
             Try
-                Dim raw = c.Request.RawUrl, p = c.Request.Url.AbsolutePath
-                Dim q = Parse(If(raw.Contains("?"), raw.Substring(raw.IndexOf("?"c) + 1), ""))
-                Dim body = New StreamReader(c.Request.InputStream, Encoding.UTF8).ReadToEnd()
-                Select Case p
-                    Case "/tms/server/client/baodao.php" : answer = TmsServer.Baodao(q, body)
-                    Case "/tms/server/client/baiduCoor.htm" : answer = TmsServer.CoorPage(q) : type = "text/html; charset=utf-8"
-                    Case "/oauth/2.0/token" : answer = OcrServer.Token(q)
-                    Case "/rest/2.0/ocr/v1/vehicle_license", "/rest/2.0/ocr/v1/driving_license", "/rest/2.0/ocr/v1/bankcard"
-                        answer = OcrServer.Recognize(p.Substring(17), q, Parse(body))
-                    Case Else : c.Response.StatusCode = 404 : answer = TmsServer.Fail("not found: " & p)
-                End Select
+                Answer(listener.GetContext())
             Catch ex As Exception
-                c.Response.StatusCode = 500 : answer = TmsServer.Fail(ex.Message)
+                Console.WriteLine(ex.Message) ' e.g. a request the listener already refused (411) or a client gone
             End Try
-            Console.WriteLine(c.Request.HttpMethod & " " & c.Request.Url.AbsolutePath & " -> " & c.Response.StatusCode)
-            Dim bytes = Encoding.UTF8.GetBytes(answer)
-            c.Response.ContentType = type
-            c.Response.KeepAlive = False ' one request per connection: the callers never close their responses
-            If Environment.GetEnvironmentVariable("M") <> "chunk" Then c.Response.ContentLength64 = bytes.Length
-            If Environment.GetEnvironmentVariable("M") = "v10" Then c.Response.ProtocolVersion = HttpVersion.Version10
-            c.Response.OutputStream.Write(bytes, 0, bytes.Length)
-            c.Response.Close()
         Loop
+    End Sub
+
+    Private Sub Answer(c As HttpListenerContext)
+        Dim type = "application/json; charset=utf-8", answer As String
+        Try
+            Dim raw = c.Request.RawUrl, p = c.Request.Url.AbsolutePath
+            Dim q = Parse(If(raw.Contains("?"), raw.Substring(raw.IndexOf("?"c) + 1), ""))
+            Dim body = New StreamReader(c.Request.InputStream, Encoding.UTF8).ReadToEnd()
+            Select Case p
+                Case "/tms/server/client/baodao.php" : answer = TmsServer.Baodao(q, body)
+                Case "/tms/server/client/baiduCoor.htm" : answer = TmsServer.CoorPage(q) : type = "text/html; charset=utf-8"
+                Case "/oauth/2.0/token" : answer = OcrServer.Token(q)
+                Case "/rest/2.0/ocr/v1/vehicle_license", "/rest/2.0/ocr/v1/driving_license", "/rest/2.0/ocr/v1/bankcard"
+                    answer = OcrServer.Recognize(p.Substring(17), q, Parse(body))
+                Case Else : c.Response.StatusCode = 404 : answer = TmsServer.Fail("not found: " & p)
+            End Select
+        Catch ex As Exception
+            c.Response.StatusCode = 500 : answer = TmsServer.Fail(ex.Message)
+        End Try
+        Console.WriteLine(c.Request.HttpMethod & " " & c.Request.Url.AbsolutePath & " -> " & c.Response.StatusCode)
+        Dim bytes = Encoding.UTF8.GetBytes(answer)
+        c.Response.ContentType = type
+        ' Chunked, not Content-Length: Mono's HttpWebRequest then frees the connection once the body is read, and
+        ' the callers never close their responses (with Content-Length the third request waits for a connection).
+        c.Response.SendChunked = True
+        c.Response.OutputStream.Write(bytes, 0, bytes.Length)
+        c.Response.Close()
     End Sub
 
     ''' <summary>Reads "a=1&amp;b=2" (query string or form body), URL-decoding names and values.</summary>

@@ -107,10 +107,36 @@ Namespace Global.QUANEREL.Common
             menu.Show(button, New Point(0, button.Height))
         End Sub
 
-        ''' <summary>The first sheet of an Excel file the user picks, rows kept where filter holds; Nothing on cancel.</summary>
+        ''' <summary>
+        ''' Asks the user for an Excel file and returns its first sheet, the header row giving the column names, with
+        ''' the rows for which filter (a DataTable expression, "1=1" for all) holds; Nothing when the user cancels.
+        ''' </summary>
         Public Shared Function GetExcelDataTable(filter As String) As DataTable
-            ' filled by the Excel-import / report work
-            Return Nothing
+            Dim dlg As New OpenFileDialog With {.Filter = "Excel (*.xls;*.xlsx)|*.xls;*.xlsx", .Title = "选择导入文件"}
+            If dlg.ShowDialog() <> DialogResult.OK Then Return Nothing
+            Dim dt As New DataTable
+            Using stream = IO.File.Open(dlg.FileName, IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.ReadWrite),
+                  reader = ExcelDataReader.ExcelReaderFactory.CreateReader(stream)
+                If Not reader.Read() Then Return dt
+                For i As Integer = 0 To reader.FieldCount - 1
+                    dt.Columns.Add(If(reader.GetValue(i), "").ToString.Trim, GetType(Object))
+                Next
+                While reader.Read()
+                    Dim values(dt.Columns.Count - 1) As Object
+                    Dim blank As Boolean = True
+                    For i As Integer = 0 To values.Length - 1
+                        values(i) = If(reader.GetValue(i), DBNull.Value)
+                        If values(i) IsNot DBNull.Value AndAlso values(i).ToString <> "" Then blank = False
+                    Next
+                    ' Rows left empty below the data are not rows of the sheet.
+                    If Not blank Then dt.Rows.Add(values)
+                End While
+            End Using
+            Dim result As DataTable = dt.Clone()
+            For Each row As DataRow In dt.Select(filter)
+                result.ImportRow(row)
+            Next
+            Return result
         End Function
 
     End Class
