@@ -1,5 +1,7 @@
 Imports System.Reflection
 
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ''' <summary>
 ''' Drives what the screens open modally under Mono while a test step runs: message boxes (their texts are kept in
 ''' Messages and each is answered with the button named by answer, else its first button), Mono's open-file dialog
@@ -21,7 +23,8 @@ Public Module Ui
                         Case "MessageBoxForm"
                             Messages.Add(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f).ToString)
                             Dim buttons = f.Controls.OfType(Of Button)()
-                            If(buttons.FirstOrDefault(Function(b) b.Text = answer), buttons.First()).PerformClick()
+                            Dim target As Button = If(buttons.FirstOrDefault(Function(b) b.Text = answer), buttons.First())
+                            target.PerformClick()
                         Case "DialogForm"
                             If files Is Nothing Then
                                 f.Controls.OfType(Of Button)().First(Function(b) b.Text = "Cancel").PerformClick()
