@@ -42,8 +42,8 @@ Public Class frmAccidentEdit
         Me.ds = UIProxy.GetDataSet("IFM_ACCIDENT", " AND ACCIDENT_ID='" & Replace(Me.id, "'", "''") & "'")
         If Me.id = "" Then
             Dim row As DataRow = ds.Tables(0).NewRow()
-            ' The generated key is held only in this row. Me.id keeps its value.
-            row("ACCIDENT_ID") = UIProxy.GetPKID
+            ' The generated key also becomes Me.id, the ITEM_ID of the attachments.
+            Me.id = UIProxy.GetPKID : row("ACCIDENT_ID") = Me.id
             ds.Tables(0).Rows.Add(row)
         End If
         ' Must follow the row insert so the bound controls have a row to bind to.

@@ -26,7 +26,7 @@ Public Class frmOfficialCarsEdit
         ds = UIProxy.GetDataSet("S_OFFICIAL_CARS", " AND CAR_ID='" + id + "'")
         If id = "" Then
             Dim row As DataRow = ds.Tables(0).NewRow()
-            row("CAR_ID") = UIProxy.GetPKID()
+            id = UIProxy.GetPKID() : row("CAR_ID") = id
             ds.Tables(0).Rows.Add(row)
         End If
         Me.BindFields(Me, ds)

@@ -29,7 +29,7 @@ Public Class frmViolationEdit
         ds = GetDataSet("IFM_VIOLATION", " AND VIOLATION_ID='" & Replace(id, "'", "''") & "'")
         If id = "" Then  '补一个空行
             Dim nr As DataRow = ds.Tables(0).NewRow
-            nr.Item("VIOLATION_ID") = GetPKID()
+            id = GetPKID() : nr.Item("VIOLATION_ID") = id
             ds.Tables(0).Rows.Add(nr)
         End If
 
