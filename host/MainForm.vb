@@ -37,6 +37,8 @@ Public Class MainForm
     Public Shared Sub Main()
         TMS.Model.UserInfo.userName = Environment.UserName
         Application.EnableVisualStyles()
+        ' An error in a screen's handler is shown, and the program goes on, as WinForms does on Windows.
+        AddHandler Application.ThreadException, Sub(s, e) MessageBox.Show(e.Exception.Message, "错误", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Application.Run(New MainForm())
     End Sub
 End Class
