@@ -133,7 +133,8 @@ Namespace Global.QUANEREL.Common
                 End While
             End Using
             Dim result As DataTable = dt.Clone()
-            For Each row As DataRow In dt.Select(filter)
+            ' Select answers in the order of a column's index when the filter names that column; the sheet's order is kept.
+            For Each row As DataRow In dt.Select(filter).OrderBy(Function(r) dt.Rows.IndexOf(r))
                 result.ImportRow(row)
             Next
             Return result

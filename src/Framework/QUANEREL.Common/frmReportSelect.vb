@@ -44,7 +44,47 @@ Namespace Global.QUANEREL.Common
                 Function(m) If(TypeOf row(m.Groups(1).Value) Is Date, CDate(row(m.Groups(1).Value)).ToString("yyyy-MM-dd"), row(m.Groups(1).Value).ToString))
             lines = filled.Replace(vbCr, "").Split(vbLf(0))
             document.DocumentName = report("REPORT_NAME").ToString
+            If Type.GetType("Mono.Runtime") IsNot Nothing Then
+                ShowPages()
+                Return
+            End If
             Using preview As New PrintPreviewDialog With {.Document = document, .Width = 800, .Height = 600}
+                preview.ShowDialog(Me)
+            End Using
+        End Sub
+
+        ''' <summary>
+        ''' The preview under Mono, whose print preview asks the printer for the page size (no page at all without an
+        ''' installed printer) and whose print button does nothing: the pages drawn on A4 images, and a print button.
+        ''' </summary>
+        Private Sub ShowPages()
+            Dim pages As New FlowLayoutPanel With {.Dock = DockStyle.Fill, .AutoScroll = True, .BackColor = Color.Gray,
+                .FlowDirection = FlowDirection.TopDown, .WrapContents = False}
+            nextLine = 0
+            Do
+                Dim page As New Bitmap(827, 1169)
+                page.SetResolution(100, 100)
+                Dim e As PrintPageEventArgs
+                Using g As Graphics = Graphics.FromImage(page)
+                    g.Clear(Color.White)
+                    e = New PrintPageEventArgs(g, New Rectangle(100, 100, 627, 969), New Rectangle(0, 0, 827, 1169), Nothing)
+                    document_PrintPage(document, e)
+                End Using
+                pages.Controls.Add(New PictureBox With {.Image = page, .Size = page.Size})
+                If Not e.HasMorePages Then Exit Do
+            Loop
+            Dim print As New Button With {.Text = "打印", .Dock = DockStyle.Top, .Height = 32}
+            AddHandler print.Click,
+                Sub()
+                    Try
+                        document.Print()
+                    Catch ex As InvalidPrinterException
+                        MessageBox.Show(ex.Message, "打印", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    End Try
+                End Sub
+            Using preview As New Form With {.Text = document.DocumentName, .ClientSize = New Size(880, 640)}
+                preview.Controls.Add(pages)
+                preview.Controls.Add(print)
                 preview.ShowDialog(Me)
             End Using
         End Sub
