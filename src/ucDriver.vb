@@ -44,7 +44,7 @@ Public Class ucDriver
         grdList.DataSource = ds.Tables(0)
     End Sub
 
-    Private Sub CSaveButton1_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub CSaveButton1_Click(sender As System.Object, e As System.EventArgs) Handles CButton2.Click
         If UIProxy.UpdateDataSet(ds) Then
             ds.AcceptChanges()
             ShowNormalMsg("保存成功")
@@ -87,7 +87,7 @@ Public Class ucDriver
         Next
     End Sub
 
-    Private Sub CButton2_Click(sender As System.Object, e As System.EventArgs) Handles CButton2.Click
+    Private Sub CButton2_Click(sender As System.Object, e As System.EventArgs)
         If UIProxy.UpdateDataSet(ds) Then
             ' Changes are accepted only after the server update succeeds, so they stay pending if
             ' saving fails.

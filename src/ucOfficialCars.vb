@@ -31,7 +31,7 @@ Public Class ucOfficialCars
         grdList.DataSource = ds.Tables(0)
     End Sub
 
-    Private Sub CSaveButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CSaveButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CButton2.Click
         If UIProxy.UpdateDataSet(ds) Then
             ' Clears row states after saving so the same changes are not sent again.
             ds.AcceptChanges()
@@ -86,7 +86,7 @@ Public Class ucOfficialCars
 
     End Sub
 
-    Private Sub CButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CButton2.Click
+    Private Sub CButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         If UIProxy.UpdateDataSet(ds) Then
             ds.AcceptChanges()
             ShowNormalMsg("保存成功")

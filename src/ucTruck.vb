@@ -35,7 +35,7 @@ Public Class ucTruck
         grdList.DataSource = ds.Tables(0)
     End Sub
 
-    Private Sub CSaveButton1_Click(sender As Object, e As EventArgs)
+    Private Sub CSaveButton1_Click(sender As Object, e As EventArgs) Handles CButton2.Click
         If UIProxy.UpdateDataSet(ds) Then
             ds.AcceptChanges()
             ShowNormalMsg("保存成功")
@@ -81,7 +81,7 @@ Public Class ucTruck
         Next
     End Sub
 
-    Private Sub CButton2_Click(sender As Object, e As EventArgs) Handles CButton2.Click
+    Private Sub CButton2_Click(sender As Object, e As EventArgs)
         If UIProxy.UpdateDataSet(ds) Then
             ' Accepting only after a successful update keeps failed changes pending for retry.
             ds.AcceptChanges()

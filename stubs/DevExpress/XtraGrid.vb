@@ -14,7 +14,7 @@ Namespace DevExpress.XtraGrid
     ' A DataGridView that shows its DataSource through the MainView's columns (auto-generated when it has none).
     Public Class GridControl
         Inherits DataGridView
-        Private view As BaseView, busy As Boolean
+        Private view As BaseView, busy As Boolean, table As DataTable
         Public ReadOnly Property EmbeddedNavigator As New ControlNavigator
         Public ReadOnly Property RepositoryItems As New RepositoryItemCollection
         Public ReadOnly Property ViewCollection As New ViewRepositoryCollection
@@ -99,6 +99,26 @@ Namespace DevExpress.XtraGrid
         End Sub
         Protected Overrides Sub OnDataSourceChanged(e As EventArgs)
             MyBase.OnDataSourceChanged(e) : RebuildColumns()
+            If table IsNot Nothing Then RemoveHandler table.RowDeleting, AddressOf RowDeleting
+            table = If(TypeOf DataSource Is DataView, CType(DataSource, DataView).Table, TryCast(DataSource, DataTable))
+            If table IsNot Nothing Then AddHandler table.RowDeleting, AddressOf RowDeleting
+        End Sub
+        ' Under Mono a click leaves the grid without focus after an edit ended on another control's click, and
+        ' Ctrl+click drops the selection and unselects the clicked row: focus is taken and Ctrl+click toggles the row.
+        Protected Overrides Sub OnMouseDown(e As MouseEventArgs)
+            If Not ContainsFocus Then Focus()
+            Dim hit = HitTest(e.X, e.Y)
+            Dim keep = If(MultiSelect AndAlso (ModifierKeys And Keys.Control) = Keys.Control AndAlso hit.RowIndex >= 0, SelectedRows.Cast(Of DataGridViewRow).ToList(), Nothing)
+            MyBase.OnMouseDown(e)
+            If keep Is Nothing Then Return
+            For Each r In keep
+                r.Selected = True
+            Next
+            Rows(hit.RowIndex).Selected = Not keep.Contains(Rows(hit.RowIndex))
+        End Sub
+        ' Mono keeps a cell in edit as the current cell after its row is gone, and then takes no more clicks.
+        Private Sub RowDeleting(sender As Object, e As DataRowChangeEventArgs)
+            If IsCurrentCellInEditMode Then CancelEdit() : EndEdit()
         End Sub
         ' A tick goes into the row at once.
         Protected Overrides Sub OnCurrentCellDirtyStateChanged(e As EventArgs)
