@@ -26,26 +26,7 @@ Namespace DevExpress.XtraEditors.Controls
     End Enum
 
     Public Class ComboBoxItemCollection
-        Friend ReadOnly List As New List(Of Object)
-        Public Function Add(item As Object) As Integer
-            List.Add(item) : Return List.Count - 1
-        End Function
-        Public Sub AddRange(items As Object())
-            List.AddRange(items)
-        End Sub
-        Public Sub Clear()
-            List.Clear()
-        End Sub
-        Public ReadOnly Property Count As Integer
-            Get
-                Return List.Count
-            End Get
-        End Property
-        Default Public ReadOnly Property Item(index As Integer) As Object
-            Get
-                Return List(index)
-            End Get
-        End Property
+        Inherits List(Of Object)
     End Class
 
     Public Class ImageComboBoxItem
@@ -57,23 +38,7 @@ Namespace DevExpress.XtraEditors.Controls
     End Class
 
     Public Class ImageComboBoxItemCollection
-        Friend ReadOnly List As New List(Of ImageComboBoxItem)
-        Public Function Add(item As ImageComboBoxItem) As Integer
-            List.Add(item) : Return List.Count - 1
-        End Function
-        Public Sub Clear()
-            List.Clear()
-        End Sub
-        Public ReadOnly Property Count As Integer
-            Get
-                Return List.Count
-            End Get
-        End Property
-        Default Public ReadOnly Property Item(index As Integer) As ImageComboBoxItem
-            Get
-                Return List(index)
-            End Get
-        End Property
+        Inherits List(Of ImageComboBoxItem)
     End Class
 
     Public Class EditorButton
@@ -84,10 +49,7 @@ Namespace DevExpress.XtraEditors.Controls
     End Class
 
     Public Class EditorButtonCollection
-        Private ReadOnly List As New List(Of EditorButton)
-        Public Sub AddRange(buttons As EditorButton())
-            List.AddRange(buttons)
-        End Sub
+        Inherits List(Of EditorButton)
     End Class
 End Namespace
 

@@ -25,10 +25,7 @@ Namespace DevExpress.XtraEditors.Repository
     End Class
 
     Public Class RepositoryItemCollection
-        Private ReadOnly List As New List(Of RepositoryItem)
-        Public Sub AddRange(items As RepositoryItem())
-            List.AddRange(items)
-        End Sub
+        Inherits List(Of RepositoryItem)
     End Class
 
     Public Class RepositoryItemTextEdit

@@ -156,7 +156,7 @@ Namespace DevExpress.XtraEditors
             End Get
         End Property
         Friend Overrides Sub DropDown()
-            ShowList(Properties.Items.List, Sub(i)
+            ShowList(Properties.Items, Sub(i)
                                                 EditValue = i : Focus() : SelectAll()
                                             End Sub)
         End Sub
@@ -186,14 +186,14 @@ Namespace DevExpress.XtraEditors
                 Return v
             End Get
             Set(value As Object)
-                Dim it = Properties.Items.List.FirstOrDefault(Function(i) Equals(i.Value, value) OrElse
+                Dim it = Properties.Items.FirstOrDefault(Function(i) Equals(i.Value, value) OrElse
                     (i.Value IsNot Nothing AndAlso value IsNot Nothing AndAlso i.Value.ToString = value.ToString))
                 ShowText(If(it IsNot Nothing, it.Description, If(value Is Nothing, "", value.ToString)))
                 If Not Equals(v, value) Then v = value : RaiseEditValueChanged()
             End Set
         End Property
         Friend Overrides Sub DropDown()
-            ShowList(Properties.Items.List, Sub(i) EditValue = CType(i, ImageComboBoxItem).Value)
+            ShowList(Properties.Items, Sub(i) EditValue = CType(i, ImageComboBoxItem).Value)
         End Sub
         Protected Overrides Sub OnMouseDown(e As MouseEventArgs)
             MyBase.OnMouseDown(e) : DropDown()

@@ -5,10 +5,7 @@ Namespace DevExpress.XtraGrid
     End Class
 
     Public Class ViewRepositoryCollection
-        Private ReadOnly List As New List(Of BaseView)
-        Public Sub AddRange(views As BaseView())
-            List.AddRange(views)
-        End Sub
+        Inherits List(Of BaseView)
     End Class
 
     ' A DataGridView that shows its DataSource through the MainView's columns (auto-generated when it has none).

@@ -6,8 +6,6 @@ Namespace Global.TMS.GUI.Control
     Public Class CBaseForm
         Inherits XtraForm
 
-        Private ReadOnly bindings As New List(Of FieldBinding)
-
         ''' <summary>
         ''' Binds every editor directly in container whose Tag is "TABLE.COLUMN" to
         ''' ds.Tables(TABLE).Rows(0)(COLUMN), both ways: the editor shows the value, an edit writes it
@@ -21,15 +19,13 @@ Namespace Global.TMS.GUI.Control
                 If parts.Length <> 2 OrElse Not ds.Tables.Contains(parts(0)) Then Continue For
                 Dim t As DataTable = ds.Tables(parts(0))
                 If t.Rows.Count = 0 OrElse Not t.Columns.Contains(parts(1)) Then Continue For
-                For i As Integer = bindings.Count - 1 To 0 Step -1
-                    If bindings(i).Editor Is c Then bindings(i).Unbind() : bindings.RemoveAt(i)
-                Next
-                bindings.Add(New FieldBinding(c, t.Rows(0), t.Columns(parts(1))))
+                ' The binding lives on through the handlers it adds to the editor and the table.
+                Dim binding As New FieldBinding(c, t.Rows(0), t.Columns(parts(1)))
             Next
         End Sub
 
         Private Class FieldBinding
-            Public ReadOnly Editor As System.Windows.Forms.Control
+            Private ReadOnly Editor As System.Windows.Forms.Control
             Private ReadOnly row As DataRow
             Private ReadOnly col As DataColumn
             Private busy As Boolean
@@ -45,15 +41,6 @@ Namespace Global.TMS.GUI.Control
                     AddHandler DirectCast(editor, CheckEdit).EditValueChanged, AddressOf EditorChanged
                 End If
                 AddHandler row.Table.ColumnChanged, AddressOf ColumnChanged
-            End Sub
-
-            Public Sub Unbind()
-                If TypeOf Editor Is TextEdit Then
-                    RemoveHandler DirectCast(Editor, TextEdit).EditValueChanged, AddressOf EditorChanged
-                Else
-                    RemoveHandler DirectCast(Editor, CheckEdit).EditValueChanged, AddressOf EditorChanged
-                End If
-                RemoveHandler row.Table.ColumnChanged, AddressOf ColumnChanged
             End Sub
 
             Private ReadOnly Property RowUsable As Boolean
