@@ -1,17 +1,20 @@
+Imports System.Drawing.Printing
 Imports QUANEREL.Common
 
 ''' <summary>Printing an accident or a violation from its edit dialog through frmReportSelect.</summary>
 Public Class ReportTests
     ''' <summary>
     ''' Clicks the dialog's print button, previews the first template offered and presses print in the preview.
-    ''' Returns the templates offered, the lines filled in (Nothing when no preview) and the pages shown.
+    ''' Returns the templates offered, the lines filled in (Nothing when no preview), the pages shown and the pages
+    ''' that went to the printer.
     ''' </summary>
-    Private Shared Function Print(edit As Form) As (offered As String(), lines As String(), pages As Integer)
-        Dim offered As String() = Nothing, lines As String() = Nothing, pages As Integer
+    Private Shared Function Print(edit As Form) As (offered As String(), lines As String(), pages As Integer, printed As Integer)
+        Dim offered As String() = Nothing, lines As String() = Nothing, pages As Integer, printed As Integer
         Ui.Click(edit, "CPrintButton1", onForm:=
             Sub(f)
                 If TypeOf f Is frmReportSelect Then
                     offered = Ui.Field(Of ListBox)(f, "lstReports").Items.Cast(Of DataRowView).Select(Function(r) r("REPORT_NAME").ToString).ToArray()
+                    AddHandler Ui.Field(Of PrintDocument)(f, "document").PrintPage, Sub() printed += 1
                     f.BeginInvoke(Sub()
                                       Ui.Field(Of Button)(f, "btnPreview").PerformClick()
                                       lines = Ui.Field(Of String())(f, "lines")
@@ -26,7 +29,7 @@ Public Class ReportTests
                 End If
             End Sub)
         edit.Close()
-        Return (offered, lines, pages)
+        Return (offered, lines, pages, printed)
     End Function
 
     Private Shared Function Open(edit As Form) As Form
@@ -47,8 +50,13 @@ Public Class ReportTests
         Assert.Contains("我方车号：" & plate & "    我方姓名：张三", r.lines)
         Assert.Contains("事故金额：888.50    处理状态：已定损", r.lines)
         Assert.Equal(1, r.pages)
-        ' This machine has no printer: printing from the preview reports it.
-        Assert.Equal({"No printers are installed."}, Ui.Messages)
+        ' Printing from the preview reports a missing printer; with one installed the page goes to it.
+        If PrinterSettings.InstalledPrinters.Count = 0 Then
+            Assert.Equal({"No printers are installed."}, Ui.Messages)
+        Else
+            Assert.Empty(Ui.Messages)
+            Assert.Equal(1, r.printed)
+        End If
     End Sub
 
     <Fact>

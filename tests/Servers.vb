@@ -18,7 +18,7 @@ Public Module Servers
         Dim data = IO.Path.Combine(IO.Path.GetTempPath(), Db.Unique("tms-data-") & ".json")
         IO.File.Copy(IO.Path.Combine(dir, "data.json"), data)
         server = Process.Start(New ProcessStartInfo("mono", """" & IO.Path.Combine(dir, "Servers.exe") & """ " & port & " """ & data & """") With {.UseShellExecute = False})
-        AddHandler AppDomain.CurrentDomain.ProcessExit, Sub() If Not server.HasExited Then server.Kill()
+        AddHandler AppDomain.CurrentDomain.DomainUnload, Sub() If Not server.HasExited Then server.Kill()
         For i As Integer = 1 To 50
             Try
                 Using client As New Net.Sockets.TcpClient("127.0.0.1", port)
