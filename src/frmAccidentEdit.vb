@@ -69,10 +69,10 @@ Public Class frmAccidentEdit
             For Each fn As String In myFileDialog.FileNames
                 fileName = System.IO.Path.GetFileName(fn)
                 newAttID = UIProxy.GetPKID
-                ' A name with no dot makes Substring throw, because LastIndexOf returns -1.
+                ' A name with no dot is all base and an empty postfix.
                 ' "a.v2.pdf" gives base "a.v2" and postfix "pdf".
-                BaseFileName = fileName.Substring(0, fileName.LastIndexOf("."))
-                PostFix = fileName.Substring(fileName.LastIndexOf(".") + 1)
+                BaseFileName = IO.Path.GetFileNameWithoutExtension(fileName)
+                PostFix = IO.Path.GetExtension(fileName).TrimStart("."c)
                 ' The server file is named by the new attachment id. The original name is kept
                 ' only in NAME.
                 If UIProxy.UploadFile(fn, "\Attachment\" & newAttID & "." & PostFix) Then
@@ -122,8 +122,8 @@ Public Class frmAccidentEdit
             ' The server file is removed only after the database delete succeeds.
             If UIProxy.ExeSql("delete from IFM_TRUCK_DRIVER_ATTACHMENT where attachment_id='" & row("ATTACHMENT_ID") & "'") Then
                 row.Delete()
-                ' Clears the delete from the DataSet so Save does not send it again.
-                Me.dsAtt.AcceptChanges()
+                ' Clears this row's delete so Save does not send it again; other pending edits stay.
+                If row.RowState = DataRowState.Deleted Then row.AcceptChanges()
                 UIProxy.DeleteServerFile("\Attachment\" & fName)
                 pic1.Image = Nothing
             End If
@@ -136,9 +136,9 @@ Public Class frmAccidentEdit
             Dim fName As String = attId & "." & postfix
             ' The cached copy is used before downloading. This is why a replace must delete it.
             If IO.File.Exists(Application.StartupPath & "\Temp\" & fName) OrElse UIProxy.DownloadFile("\Attachment\" & fName, Application.StartupPath & "\Temp\" & fName) Then
-                Dim stream As New System.IO.FileStream(Application.StartupPath & "\Temp\" & fName, System.IO.FileMode.Open, System.IO.FileAccess.Read)
-                pic1.Image = System.Drawing.Image.FromStream(stream)
-                stream.Close()
+                Using stream As New System.IO.FileStream(Application.StartupPath & "\Temp\" & fName, System.IO.FileMode.Open, System.IO.FileAccess.Read), img As System.Drawing.Image = System.Drawing.Image.FromStream(stream)
+                    pic1.Image = New System.Drawing.Bitmap(img)
+                End Using
             End If
         End If
     End Sub
@@ -177,7 +177,7 @@ Public Class frmAccidentEdit
 
             Dim fileName As String = System.IO.Path.GetFileName(myFileDialog.FileName)
 
-            Dim postfix As String = fileName.Substring(fileName.LastIndexOf(".") + 1)
+            Dim postfix As String = IO.Path.GetExtension(fileName).TrimStart("."c)
             ' The attachment keeps its id and NAME. Only POSTFIX changes.
             If UIProxy.UploadFile(myFileDialog.FileName, "\Attachment\" & attID & "." & postfix) AndAlso UIProxy.ExecuteNonQuerySQL("CommonBiz", "ExeSql", New Object() {"update IFM_TRUCK_DRIVER_ATTACHMENT set postfix='" & Replace(postfix, "'", "''") & "' where attachment_id='" & attID & "'"}) Then
                 Dim picFile As String = Application.StartupPath & "\Temp\" & attID & "." & postfix
@@ -203,6 +203,7 @@ Public Class frmAccidentEdit
         If Not System.IO.Directory.Exists(folder) Then
             System.IO.Directory.CreateDirectory(folder)
         End If
+        Dim bolResult As Boolean = True
         For Each row As DataRow In dsAtt.Tables("IFM_TRUCK_DRIVER_ATTACHMENT").Rows
             If row("POSTFIX").ToString <> "" Then
                 Dim sFile As String = row("ATTACHMENT_ID").ToString & "." & row("POSTFIX").ToString
@@ -214,12 +215,12 @@ Public Class frmAccidentEdit
                 Else
                     tFile = row("SEQ_NO").ToString & "." & row("NAME").ToString & "." & row("POSTFIX").ToString
                 End If
-                ' The download result is not checked. The message below appears either way.
-                UIProxy.DownloadFile("\Attachment\" & sFile, folder & "\" & tFile)
+                ' A failed download does not stop the loop. The message below says whether all arrived.
+                If Not UIProxy.DownloadFile("\Attachment\" & sFile, folder & "\" & tFile) Then bolResult = False
             End If
 
         Next
-        MessageBox.Show("附件已下载到" & folder)
+        MessageBox.Show(If(bolResult, "附件已下载到", "有附件下载失败，其余已下载到") & folder)
     End Sub
 
     Private Sub CPrintButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CPrintButton1.Click

@@ -79,8 +79,8 @@ Public Class frmDriverEdit
             For Each i In openFileDialog.FileNames
                 Dim fileName As String = Path.GetFileName(i)
                 attId = TMS.GUI.LogixConnector.UIProxy.GetPKID()
-                Dim scriptName As String = fileName.Substring(0, fileName.LastIndexOf("."))
-                postfix = fileName.Substring(fileName.LastIndexOf(".") + 1)
+                Dim scriptName As String = Path.GetFileNameWithoutExtension(fileName)
+                postfix = Path.GetExtension(fileName).TrimStart("."c)
 
                 ' The row is inserted only after the upload returns True; a failure clears b but
                 ' the loop goes on with the remaining files.
@@ -143,7 +143,7 @@ Public Class frmDriverEdit
                 oldRow.Delete()
                 ' Committing the deletion here stops the later Save from sending a second delete
                 ' for this row through UpdateDataSet(dsAtt).
-                dsAtt.AcceptChanges()
+                If oldRow.RowState = DataRowState.Deleted Then oldRow.AcceptChanges()
                 TMS.GUI.LogixConnector.UIProxy.DeleteServerFile("\Attachment\" & fileName)
 
                 pic1.Image = Nothing
@@ -164,9 +164,9 @@ Public Class frmDriverEdit
             ' A Temp copy is reused when present, so whatever replaces a file must remove its Temp
             ' copy first, or the old image is shown.
             If File.Exists(Application.StartupPath & "\Temp\" & fileName) OrElse TMS.GUI.LogixConnector.UIProxy.DownloadFile("\Attachment\" & fileName, Application.StartupPath & "\Temp\" & fileName) Then
-                Dim FS As New FileStream(Application.StartupPath & "\Temp\" & fileName, FileMode.Open, FileAccess.Read)
-                pic1.Image = Image.FromStream(FS)
-                FS.Close()
+                Using FS As New FileStream(Application.StartupPath & "\Temp\" & fileName, FileMode.Open, FileAccess.Read), img As Image = Image.FromStream(FS)
+                    pic1.Image = New Bitmap(img)
+                End Using
             End If
         End If
     End Sub
@@ -209,7 +209,7 @@ Public Class frmDriverEdit
         Dim openFileDialog As OpenFileDialog = New OpenFileDialog
         If openFileDialog.ShowDialog() = DialogResult.OK Then
             Dim scriptName As String = Path.GetFileName(openFileDialog.FileName)
-            Dim postfix As String = scriptName.Substring(scriptName.LastIndexOf(".") + 1)
+            Dim postfix As String = Path.GetExtension(scriptName).TrimStart("."c)
 
             If TMS.GUI.LogixConnector.UIProxy.UploadFile(openFileDialog.FileName, "\Attachment\" & attId & "." & postfix) Then
 
@@ -275,6 +275,7 @@ Public Class frmDriverEdit
             Directory.CreateDirectory(targerFolder)
         End If
 
+        Dim b As Boolean = True
         For Each row As DataRow In dsAtt.Tables("IFM_TRUCK_DRIVER_ATTACHMENT").Rows
             ' Rows without POSTFIX have no stored file.
             If row("POSTFIX").ToString() = "" Then
@@ -291,10 +292,10 @@ Public Class frmDriverEdit
                 fileName = row("SEQ_NO").ToString & "." & row("NAME").ToString & "." & row("POSTFIX").ToString()
             End If
 
-            TMS.GUI.LogixConnector.UIProxy.DownloadFile("\Attachment\" & attId, targerFolder & "\" & fileName)
+            If Not TMS.GUI.LogixConnector.UIProxy.DownloadFile("\Attachment\" & attId, targerFolder & "\" & fileName) Then b = False
         Next
 
-        MessageBox.Show("附件已下载到" & targerFolder)
+        MessageBox.Show(If(b, "附件已下载到", "有附件下载失败，其余已下载到") & targerFolder)
     End Sub
 
     Private Sub DropDownButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DropDownButton1.Click
@@ -379,13 +380,14 @@ Public Class frmDriverEdit
                                         , "驾驶证主页解析结果", MessageBoxButtons.YesNo) = System.Windows.Forms.DialogResult.Yes Then
                     ' These writes change only the bound row in ds; nothing reaches the database
                     ' until Save. The licence number goes into IDCARD_NO.
+                    Dim lisTo As Date = DateTime.ParseExact(vTo, "yyyyMMdd", Nothing)
                     ds.Tables("S_DRIVER").Rows(0)("IDCARD_NO") = vNumber
                     ds.Tables("S_DRIVER").Rows(0)("HOSE") = vAddress
                     ds.Tables("S_DRIVER").Rows(0)("VEHICLE_TYPE") = vType
                     ds.Tables("S_DRIVER").Rows(0)("GENDER") = vSex
-                    ' vTo must be eight digits in yyyyMMdd order, or ParseExact throws; the fields
-                    ' above have already been written to the row by then.
-                    ds.Tables("S_DRIVER").Rows(0)("LIS_TO") = DateTime.ParseExact(vTo, "yyyyMMdd", Nothing)
+                    ' vTo must be eight digits in yyyyMMdd order, or ParseExact throws; it is parsed
+                    ' before the first write, so the row is then left unchanged.
+                    ds.Tables("S_DRIVER").Rows(0)("LIS_TO") = lisTo
                 End If
 
             Catch ex As Exception
@@ -403,11 +405,12 @@ Public Class frmDriverEdit
         request.ContentLength = bys.Length
         Dim my As Stream = request.GetRequestStream()
         my.Write(bys, 0, bys.Length)
+        my.Close()
         Dim response As HttpWebResponse = request.GetResponse()
         Dim MyResultStream As Stream = response.GetResponseStream()
         Dim MyStreamReader As StreamReader = New StreamReader(MyResultStream)
         Dim respText As String = MyStreamReader.ReadToEnd()
-        my.Close()
+        response.Close()
         Return respText
     End Function
 

@@ -49,6 +49,7 @@ Public Class frmOfficeEdit
             Dim stream As Stream = response.GetResponseStream
             Dim sr As New StreamReader(stream)
             Dim html As String = sr.ReadToEnd
+            response.Close()
             Dim jo As JObject = DirectCast(JsonConvert.DeserializeObject(html), JObject)
             Dim obj As JObject = jo.GetValue("detail")
             drTmp("ID") = Val(obj("ID").ToString)
@@ -86,6 +87,7 @@ Public Class frmOfficeEdit
         Dim streamYonghu As Stream = responseYonghu.GetResponseStream
         Dim srYonghu As New StreamReader(streamYonghu)
         Dim htmlYonghu As String = srYonghu.ReadToEnd
+        responseYonghu.Close()
         Dim joYonghu As JObject = DirectCast(JsonConvert.DeserializeObject(htmlYonghu), JObject)
         Dim lstYonghu As JArray = joYonghu.GetValue("list")
         For Each oYonghu As JObject In lstYonghu
@@ -139,11 +141,12 @@ Public Class frmOfficeEdit
         http.ContentLength = byteData.Length
         postStream = http.GetRequestStream()
         postStream.Write(byteData, 0, byteData.Length)
+        postStream.Close()
         Dim response As HttpWebResponse = http.GetResponse()
         Dim stream As Stream = response.GetResponseStream()
         Dim sr As StreamReader = New StreamReader(stream)
         Dim content As String = sr.ReadToEnd()
-        postStream.Close()
+        response.Close()
 
         ' This is set only after the POST returns. Any exception from the request leaves the
         ' dialog open.

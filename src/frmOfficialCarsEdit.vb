@@ -55,8 +55,8 @@ Public Class frmOfficialCarsEdit
             For Each fullname In filedialog.FileNames
                 filename = Path.GetFileName(fullname) '得到文件名，上传的是文件名+后缀
                 oId = UIProxy.GetPKID()
-                justName = filename.Substring(0, filename.LastIndexOf(".")) '文件名(不要后缀)
-                postFix = filename.Substring(filename.LastIndexOf(".") + 1) '后缀
+                justName = Path.GetFileNameWithoutExtension(filename) '文件名(不要后缀)
+                postFix = Path.GetExtension(filename).TrimStart("."c) '后缀
 
                 If UIProxy.UploadFile(fullname, "\Attachment\" + oId + "." + postFix) Then
 
@@ -109,7 +109,7 @@ Public Class frmOfficialCarsEdit
             attName = attDr("ATTACHMENT_ID") & "." & attDr("POSTFIX")
             If UIProxy.ExeSql("delete from IFM_OFFICIAL_CAR_ATTACHMENT where attachment_id='" & attDr("ATTACHMENT_ID") & "'") Then
                 attDr.Delete()
-                dsAtt.AcceptChanges()
+                If attDr.RowState = DataRowState.Deleted Then attDr.AcceptChanges()
                 UIProxy.DeleteServerFile("\Attachment\" + attName)
                 Me.pic1.Image = Nothing
             End If
@@ -122,9 +122,9 @@ Public Class frmOfficialCarsEdit
         If postfix.ToUpper = "JPG" OrElse postfix.ToUpper = "JPEG" OrElse postfix.ToUpper = "PNG" OrElse postfix.ToUpper = "BMP" Then
             Dim showFileName = attId + "." + postfix
             If IsInsideFolder(Application.StartupPath + "\Temp", Application.StartupPath + "\Temp\" + showFileName) AndAlso (IO.File.Exists(Application.StartupPath + "\Temp\" + showFileName) OrElse UIProxy.DownloadFile("\Attachment\" + showFileName, Application.StartupPath + "\Temp\" + showFileName)) Then
-                Dim sm As IO.FileStream = New IO.FileStream(Application.StartupPath + "\Temp\" + showFileName, IO.FileMode.Open, IO.FileAccess.Read)
-                Me.pic1.Image = Image.FromStream(sm)
-                sm.Close()
+                Using sm As IO.FileStream = New IO.FileStream(Application.StartupPath + "\Temp\" + showFileName, IO.FileMode.Open, IO.FileAccess.Read), img As Image = Image.FromStream(sm)
+                    Me.pic1.Image = New Bitmap(img)
+                End Using
             End If
         End If
     End Sub
@@ -160,7 +160,7 @@ Public Class frmOfficialCarsEdit
 
         If filedialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
             filename = Path.GetFileName(filedialog.FileName)
-            postFix = filename.Substring(filename.LastIndexOf(".") + 1)
+            postFix = Path.GetExtension(filename).TrimStart("."c)
             If UIProxy.UploadFile(filedialog.FileName, "\Attachment\" + attId + "." + postFix) Then
                 If UIProxy.ExecuteNonQuerySQL("CommonBiz", "ExeSql", New Object() {"update IFM_OFFICIAL_CAR_ATTACHMENT set postfix='" + postFix.Replace("'", "''") + "' where attachment_id='" + attId + "'"}) Then
                     targetFile = Application.StartupPath + "\Temp\" + attId + "." + postFix
@@ -188,6 +188,7 @@ Public Class frmOfficialCarsEdit
         End If
         Dim attDr As DataRow
         Dim attName As String, newName As String
+        Dim allOK As Boolean = True
         For Each attDr In dsAtt.Tables("IFM_OFFICIAL_CAR_ATTACHMENT").Rows
             If attDr("POSTFIX").ToString <> "" Then
                 attName = attDr("ATTACHMENT_ID").ToString + "." + attDr("POSTFIX").ToString
@@ -198,11 +199,11 @@ Public Class frmOfficialCarsEdit
                     newName = attDr("SEQ_NO").ToString + "." + attDr("NAME").ToString + "." + attDr("POSTFIX").ToString
                 End If
                 If IsInsideFolder(savePath, savePath + "\" + newName) Then
-                    UIProxy.DownloadFile("\Attachment\" + attName, savePath + "\" + newName)
+                    If Not UIProxy.DownloadFile("\Attachment\" + attName, savePath + "\" + newName) Then allOK = False
                 End If
             End If
         Next
-        MessageBox.Show("附件已下载到" & savePath)
+        MessageBox.Show(If(allOK, "附件已下载到", "有附件下载失败，其余已下载到") & savePath)
     End Sub
 
     Private Sub pic1_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pic1.DoubleClick

@@ -57,8 +57,8 @@ Partial Public Class frmTruckEdit
                 AttId = GetPKID()
                 ' The name is the text before the last dot and the postfix is the text after it.
                 ' For example, "lic.front.jpg" gives NAME "lic.front" and POSTFIX "jpg".
-                saveId = s.Substring(0, s.LastIndexOf("."))
-                postfix = s.Substring(s.LastIndexOf(".") + 1)
+                saveId = Path.GetFileNameWithoutExtension(s)
+                postfix = Path.GetExtension(s).TrimStart("."c)
                 ' The stored file is named by a newly generated key plus the extension, so two
                 ' uploads with the same original name do not overwrite each other.
                 If UploadFile(fn, "\Attachment\" & AttId & "." & postfix) Then
@@ -109,7 +109,7 @@ Partial Public Class frmTruckEdit
                 dataRow.Delete()
                 ' AcceptChanges drops the deleted row from the pending changes. Without it, a
                 ' later save through UpdateDataSet(dsAtt) would send the same delete again.
-                dsAtt.AcceptChanges()
+                If dataRow.RowState = DataRowState.Deleted Then dataRow.AcceptChanges()
                 ' The server file is removed only after the database row is gone, so a failed
                 ' delete never leaves a row pointing at a missing file.
                 DeleteServerFile("\Attachment\" & ftpFile)
@@ -125,9 +125,9 @@ Partial Public Class frmTruckEdit
             ' A copy already in Temp is used without downloading again. Replacing a file therefore
             ' has to clear that copy first, or the old picture would keep showing.
             If File.Exists(Application.StartupPath & "\Temp\" & ftpFile) OrElse DownloadFile("\Attachment\" & ftpFile, Application.StartupPath & "\Temp\" & ftpFile) Then
-                Dim fsR As FileStream = New FileStream(Application.StartupPath & "\Temp\" & ftpFile, FileMode.Open, FileAccess.Read)
-                pic1.Image = Image.FromStream(fsR)
-                fsR.Close()
+                Using fsR As FileStream = New FileStream(Application.StartupPath & "\Temp\" & ftpFile, FileMode.Open, FileAccess.Read), img As Image = Image.FromStream(fsR)
+                    pic1.Image = New Bitmap(img)
+                End Using
             End If
         End If
     End Sub
@@ -163,7 +163,7 @@ Partial Public Class frmTruckEdit
         Dim opf As New OpenFileDialog
         If opf.ShowDialog = Windows.Forms.DialogResult.OK Then
             Dim s As String = Path.GetFileName(opf.FileName)
-            Dim postfix As String = s.Substring(s.LastIndexOf(".") + 1)
+            Dim postfix As String = Path.GetExtension(s).TrimStart("."c)
             If UploadFile(opf.FileName, "\Attachment\" & attId & "." & postfix) Then
                 If ExecuteNonQuerySQL( _
                     "CommonBiz", _

@@ -21,6 +21,7 @@ Partial Public Class frmTruckEdit
             IO.Directory.CreateDirectory(SpecialFolder)
         End If
 
+        Dim ok As Boolean = True
         For Each row As DataRow In dsAtt.Tables("IFM_TRUCK_DRIVER_ATTACHMENT").Rows
             ' Rows without a POSTFIX are skipped, since no stored file name can be built for them.
             If row.Item("POSTFIX").ToString <> "" Then
@@ -35,11 +36,11 @@ Partial Public Class frmTruckEdit
                 End If
                 ' The server file is named ATTACHMENT_ID.POSTFIX, while the local copy gets the
                 ' readable name built above.
-                UIProxy.DownloadFile("\Attachment\" & s, SpecialFolder & "\" & ss)
+                If Not UIProxy.DownloadFile("\Attachment\" & s, SpecialFolder & "\" & ss) Then ok = False
             End If
         Next
 
-        MessageBox.Show("附件已下载到" & SpecialFolder)
+        MessageBox.Show(If(ok, "附件已下载到", "有附件下载失败，其余已下载到") & SpecialFolder)
     End Sub
 
     Private Sub DropDownButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DropDownButton1.Click
@@ -124,15 +125,16 @@ Partial Public Class frmTruckEdit
             ' Only Yes writes, and only into row 0 of the in-memory S_TRUCK table. This handler
             ' does not save anything.
             If MessageBox.Show(msg, "车头行驶证主页解析结果", MessageBoxButtons.YesNo) = Windows.Forms.DialogResult.Yes Then
+                Dim buyDate As Date = DateTime.ParseExact(date_run, "yyyyMMdd", Nothing)
                 ds.Tables("S_TRUCK").Rows(0).Item("CT_VIN") = vin
                 ds.Tables("S_TRUCK").Rows(0).Item("CT_TYPE") = [type]
                 ds.Tables("S_TRUCK").Rows(0).Item("CT_BRAND") = brand
                 ds.Tables("S_TRUCK").Rows(0).Item("CT_OWNER") = n
                 ds.Tables("S_TRUCK").Rows(0).Item("ENG_NO") = eg
-                ' date_run must be exactly eight digits, e.g. "20150312" gives 12 March 2015. If
-                ' this throws, the five columns set above keep their new values and the failure
-                ' message is still shown.
-                ds.Tables("S_TRUCK").Rows(0).Item("CT_BUY_DATE") = DateTime.ParseExact(date_run, "yyyyMMdd", Nothing)
+                ' date_run must be exactly eight digits, e.g. "20150312" gives 12 March 2015. It is
+                ' parsed before the first write, so if it throws no column changes and the failure
+                ' message is shown.
+                ds.Tables("S_TRUCK").Rows(0).Item("CT_BUY_DATE") = buyDate
             End If
         Catch ex As Exception
             MessageBox.Show("识别失败，请确认图片为行驶证主页，且图片清晰。")
@@ -155,11 +157,12 @@ Partial Public Class frmTruckEdit
 
         Dim stream As IO.Stream = request.GetRequestStream()
         stream.Write(data, 0, data.Length)
+        stream.Close()
 
         Dim response As System.Net.HttpWebResponse = CType(request.GetResponse, System.Net.HttpWebResponse)
         Dim html As String = New IO.StreamReader(response.GetResponseStream()).ReadToEnd()
 
-        stream.Close()
+        response.Close()
 
         postWebRequest = html
     End Function
@@ -246,6 +249,8 @@ Partial Public Class frmTruckEdit
             msg = msg & vbCrLf & vbCrLf & "是否写入？"
 
             If MessageBox.Show(msg, "车头行驶证副页解析结果", MessageBoxButtons.YesNo) = Windows.Forms.DialogResult.Yes Then
+                Dim high As String = wkcc.Split("X"c)(2).Replace("mm", "")
+                Dim bfDate As Date = DateTime.ParseExact(bz, "yyyy-MM-dd", Nothing)
                 ' Only the literal "kg" is removed, e.g. "18000kg" becomes "18000". Any other unit
                 ' text reaches the column unchanged.
                 ds.Tables("S_TRUCK").Rows(0).Item("CT_HDZZL") = hdzl.Replace("kg", "")
@@ -255,13 +260,13 @@ Partial Public Class frmTruckEdit
                 ' than three parts throws into the Catch.
                 ds.Tables("S_TRUCK").Rows(0).Item("CT_CHANG") = wkcc.Split("X"c)(0)
                 ds.Tables("S_TRUCK").Rows(0).Item("CT_WIDTH") = wkcc.Split("X"c)(1)
-                ds.Tables("S_TRUCK").Rows(0).Item("CT_HIGH") = wkcc.Split("X"c)(2).Replace("mm", "")
+                ds.Tables("S_TRUCK").Rows(0).Item("CT_HIGH") = high
                 ds.Tables("S_TRUCK").Rows(0).Item("PEP_NUM") = hdzr.Replace("人", "")
                 ds.Tables("S_TRUCK").Rows(0).Item("CT_ZZL") = zzl.Replace("kg", "")
                 ds.Tables("S_TRUCK").Rows(0).Item("CT_ZQYZZL") = zqyzzl.Replace("kg", "")
                 ' The remark text must be exactly yyyy-MM-dd, e.g. "2020-05-31". Any other content
-                ' throws after the columns above have been set.
-                ds.Tables("S_TRUCK").Rows(0).Item("CT_BF_DATE") = DateTime.ParseExact(bz, "yyyy-MM-dd", Nothing)
+                ' throws before the first column is set.
+                ds.Tables("S_TRUCK").Rows(0).Item("CT_BF_DATE") = bfDate
             End If
         Catch ex As Exception
             MessageBox.Show("识别失败，请确认图片为行驶证副页，且图片清晰。")
@@ -333,6 +338,7 @@ Partial Public Class frmTruckEdit
             msg = msg & vbCrLf & vbCrLf & "是否写入？"
 
             If MessageBox.Show(msg, "挂车行驶证主页解析结果", MessageBoxButtons.YesNo) = Windows.Forms.DialogResult.Yes Then
+                Dim buyDate As Date = DateTime.ParseExact(date_run, "yyyyMMdd", Nothing)
                 ds.Tables("S_TRUCK").Rows(0).Item("GUA_VIN") = vin
                 ds.Tables("S_TRUCK").Rows(0).Item("GUA_TYPE") = [type]
                 ds.Tables("S_TRUCK").Rows(0).Item("GUA_BRAND") = brand
@@ -340,7 +346,7 @@ Partial Public Class frmTruckEdit
                 ' Unlike the tractor front page, the trailer front page also writes the plate
                 ' number, into TRUCK_NO_G.
                 ds.Tables("S_TRUCK").Rows(0).Item("TRUCK_NO_G") = tnum
-                ds.Tables("S_TRUCK").Rows(0).Item("GUA_BUY_DATE") = DateTime.ParseExact(date_run, "yyyyMMdd", Nothing)
+                ds.Tables("S_TRUCK").Rows(0).Item("GUA_BUY_DATE") = buyDate
             End If
         Catch ex As Exception
             MessageBox.Show("识别失败，请确认图片为行驶证主页，且图片清晰。")

@@ -81,6 +81,9 @@ Partial Public Class frmTruckEdit
                         vbCrLf + "备注: " + memo + vbCrLf + "档案编号: " + archiveNumber + "" + _
                         vbCrLf + "号牌号码: " + plateNumber + vbCrLf + "证芯编号: " + chipNumber + "" + vbCrLf + vbCrLf + "是否写入？", "挂车行驶证副页解析结果", MessageBoxButtons.YesNo) = Windows.Forms.DialogResult.Yes Then
                 ' Only the first S_TRUCK row is filled, and the "kg" suffix is stripped.
+                Dim high As String = outlineDimension.Split("X"c)(2).Replace("mm", "")
+                Dim bfDate As Date = DateTime.ParseExact(memo, "yyyy-MM-dd", Nothing)
+                Dim yxq As String = inspectionRecord.Substring(0, 4) + "-" + inspectionRecord.Substring(5, 2) + "-" + CStr(DateTime.DaysInMonth(CInt(inspectionRecord.Substring(0, 4)), CInt(inspectionRecord.Substring(5, 2))))
                 ds.Tables("S_TRUCK").Rows(0).Item("GUA_HDZZL") = approvedLoad.Replace("kg", "")
                 ds.Tables("S_TRUCK").Rows(0).Item("GUA_ZBZL") = tareMass.Replace("kg", "")
                 ' The outline size is split on "X" into length, width and height, and only the
@@ -88,15 +91,15 @@ Partial Public Class frmTruckEdit
                 ' handles it.
                 ds.Tables("S_TRUCK").Rows(0).Item("CHANG") = outlineDimension.Split("X"c)(0)
                 ds.Tables("S_TRUCK").Rows(0).Item("WIDTH") = outlineDimension.Split("X"c)(1)
-                ds.Tables("S_TRUCK").Rows(0).Item("HIGH") = outlineDimension.Split("X"c)(2).Replace("mm", "")
+                ds.Tables("S_TRUCK").Rows(0).Item("HIGH") = high
                 ds.Tables("S_TRUCK").Rows(0).Item("GUA_ZZL") = totalMass.Replace("kg", "")
-                ' The memo must be exactly yyyy-MM-dd. Otherwise ParseExact throws, and the values
-                ' already assigned above stay in the row.
-                ds.Tables("S_TRUCK").Rows(0).Item("GUA_BF_DATE") = DateTime.ParseExact(memo, "yyyy-MM-dd", Nothing)
+                ' The memo must be exactly yyyy-MM-dd. Otherwise ParseExact throws before the first
+                ' write, and the row keeps all its values.
+                ds.Tables("S_TRUCK").Rows(0).Item("GUA_BF_DATE") = bfDate
                 ' GUA_YXQ becomes the last day of the month in the inspection record. The year is
                 ' read from characters 0–3 and the month from 5–6, with one separator assumed
                 ' between them. For example, month 02 of a non-leap year gives day 28.
-                ds.Tables("S_TRUCK").Rows(0).Item("GUA_YXQ") = inspectionRecord.Substring(0, 4) + "-" + inspectionRecord.Substring(5, 2) + "-" + CStr(DateTime.DaysInMonth(CInt(inspectionRecord.Substring(0, 4)), CInt(inspectionRecord.Substring(5, 2))))
+                ds.Tables("S_TRUCK").Rows(0).Item("GUA_YXQ") = yxq
             End If
 
         Catch ex As Exception

@@ -53,10 +53,10 @@ Public Class frmViolationEdit
             For Each fullName In bOpen.FileNames
                 filename = IO.Path.GetFileName(fullName)
                 ih_pk = GetPKID()
-                ' Each chosen name must contain a dot. The name is split at the last dot, so
-                ' "a.b.jpg" is stored with NAME "a.b" and POSTFIX "jpg".
-                fn = filename.Substring(0, filename.LastIndexOf("."))
-                postfix = filename.Substring(filename.LastIndexOf(".") + 1)
+                ' The name is split at the last dot, so "a.b.jpg" is stored with NAME "a.b" and
+                ' POSTFIX "jpg"; a name with no dot gets an empty POSTFIX.
+                fn = IO.Path.GetFileNameWithoutExtension(filename)
+                postfix = IO.Path.GetExtension(filename).TrimStart("."c)
 
                 ' The server copy is named by the new ATTACHMENT_ID plus the extension, not by the
                 ' user's file name.
@@ -106,8 +106,8 @@ Public Class frmViolationEdit
             If ExeSql("delete from IFM_TRUCK_DRIVER_ATTACHMENT where attachment_id='" & dr.Item("ATTACHMENT_ID") & "'") Then
                 dr.Delete()
                 ' Accepting the delete here removes the row from dsAtt, so a later Save does not
-                ' send the delete again.
-                dsAtt.AcceptChanges()
+                ' send the delete again. Other rows keep their pending changes.
+                If dr.RowState = DataRowState.Deleted Then dr.AcceptChanges()
                 DeleteServerFile("\Attachment\" & filename)
                 pic1.Image = Nothing
             End If
@@ -124,9 +124,9 @@ Public Class frmViolationEdit
             ' A cached copy in Temp is used before downloading, so any change to a server file
             ' must remove its cached copy first.
             If System.IO.File.Exists(Application.StartupPath & "\Temp\" & filename) OrElse DownloadFile("\Attachment\" & filename, Application.StartupPath & "\Temp\" & filename) Then
-                Dim fs As New System.IO.FileStream(Application.StartupPath & "\Temp\" & filename, IO.FileMode.Open, IO.FileAccess.Read)
-                pic1.Image = Image.FromStream(fs)
-                fs.Close()
+                Using fs As New System.IO.FileStream(Application.StartupPath & "\Temp\" & filename, IO.FileMode.Open, IO.FileAccess.Read), img As Image = Image.FromStream(fs)
+                    pic1.Image = New Bitmap(img)
+                End Using
             End If
         End If
     End Sub
@@ -165,7 +165,7 @@ Public Class frmViolationEdit
             Dim fullName, filename, postfix As String
             fullName = bOpen.FileName
             filename = IO.Path.GetFileName(fullName)
-            postfix = filename.Substring(filename.LastIndexOf(".") + 1)
+            postfix = IO.Path.GetExtension(filename).TrimStart("."c)
             If UploadFile(fullName, "\Attachment\" & ih_pk & "." & postfix) Then  '上传文件
 
                 If ExecuteNonQuerySQL("CommonBiz", "ExeSql", New Object() {"update IFM_TRUCK_DRIVER_ATTACHMENT set postfix='" & Replace(postfix, "'", "''") & "' where attachment_id='" & Replace(ih_pk, "'", "''") & "'"}) Then
@@ -198,6 +198,7 @@ Public Class frmViolationEdit
 
         If Not IO.Directory.Exists(path) Then IO.Directory.CreateDirectory(path)
         Dim filename As String
+        Dim done As Boolean = True
         For Each dr As DataRow In dsAtt.Tables("IFM_TRUCK_DRIVER_ATTACHMENT").Rows
             If dr.Item("POSTFIX").ToString <> "" Then
                 filename = dr.Item("ATTACHMENT_ID").ToString & "." & dr.Item("POSTFIX").ToString
@@ -209,11 +210,11 @@ Public Class frmViolationEdit
                 Else
                     fn = dr.Item("SEQ_NO").ToString & "." & dr.Item("NAME").ToString & "." & dr.Item("POSTFIX").ToString
                 End If
-                DownloadFile("\Attachment\" & filename, path & "\" & fn)
+                If Not DownloadFile("\Attachment\" & filename, path & "\" & fn) Then done = False
             End If
 
         Next
-        MessageBox.Show("附件已下载到" & path)
+        MessageBox.Show(If(done, "附件已下载到", "有附件下载失败，其余已下载到") & path)
     End Sub
 
     Private Sub CPrintButton1_Click(sender As System.Object, e As System.EventArgs) Handles CPrintButton1.Click

@@ -129,6 +129,7 @@ Public Class ucAccident
         Dim frm As New frmAccidentEdit
         frm.id = dr("ACCIDENT_ID").ToString
         frm.ShowDialog()
+        frm.Dispose()
     End Sub
 
     Private Sub CResetButton1_Click(sender As Object, e As EventArgs) Handles CResetButton1.Click

@@ -34,6 +34,7 @@ Public Class ucDriver
 
         frm.id = CStr(row.Item("DRIVER_ID"))
         frm.ShowDialog()
+        frm.Dispose()
     End Sub
     Private Sub CRefreshButton1_Click(sender As System.Object, e As System.EventArgs) Handles CRefreshButton1.Click
         LoadData()
@@ -93,6 +94,8 @@ Public Class ucDriver
             ' saving fails.
             ds.AcceptChanges()
             ShowNormalMsg("已保存")
+        Else
+            ShowErrorMsg("保存失败，请检查网络和数据情况")
         End If
     End Sub
 

@@ -36,6 +36,7 @@ Public Class ucOffice
         Dim respStream As Stream = resp.GetResponseStream()
         Dim sr As StreamReader = New StreamReader(respStream)
         Dim st As String = sr.ReadToEnd()
+        resp.Close()
 
         Dim jo As JObject = JsonConvert.DeserializeObject(st)
 
@@ -79,6 +80,7 @@ Public Class ucOffice
         If f.ShowDialog = Windows.Forms.DialogResult.OK Then
             LoadData()
         End If
+        f.Dispose()
     End Sub
 
     Private Sub btnDel_Click(sender As Object, e As EventArgs) Handles btnDel.Click
@@ -94,6 +96,7 @@ Public Class ucOffice
         Dim respStream As Stream = resp.GetResponseStream()
         Dim sr As StreamReader = New StreamReader(respStream)
         Dim st As String = sr.ReadToEnd()
+        resp.Close()
 
         LoadData()
     End Sub

@@ -19,6 +19,7 @@ Public Class ucOfficialCars
         Dim frmEdit As New frmOfficialCarsEdit
         frmEdit.id = CStr(row.Item("CAR_ID"))
         frmEdit.ShowDialog()
+        frmEdit.Dispose()
     End Sub
 
     Private Sub CRefreshButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CRefreshButton1.Click
@@ -90,6 +91,8 @@ Public Class ucOfficialCars
         If UIProxy.UpdateDataSet(ds) Then
             ds.AcceptChanges()
             ShowNormalMsg("保存成功")
+        Else
+            ShowErrorMsg("保存失败，请检查网络和数据情况")
         End If
     End Sub
 

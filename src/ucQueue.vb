@@ -34,6 +34,7 @@ Public Class ucQueue
         Dim MyStream As IO.Stream = MyWebResponse.GetResponseStream()
         Dim MyReader As New IO.StreamReader(MyStream) '建立流读取方法
         Dim responseData As String = MyReader.ReadToEnd()
+        MyWebResponse.Close()
         Dim MyJson As Newtonsoft.Json.Linq.JObject = Newtonsoft.Json.JsonConvert.DeserializeObject(responseData)
         Dim MyListM As Newtonsoft.Json.Linq.JArray = MyJson.GetValue("list")
 
@@ -74,6 +75,7 @@ Public Class ucQueue
         Dim MyStream As IO.Stream = MyWebResponse.GetResponseStream()
         Dim MyReader As New IO.StreamReader(MyStream) '建立流读取方法
         Dim responseData As String = MyReader.ReadToEnd()
+        MyWebResponse.Close()
         Dim MyJson As Newtonsoft.Json.Linq.JObject = Newtonsoft.Json.JsonConvert.DeserializeObject(responseData)
         Dim MyListM As Newtonsoft.Json.Linq.JArray = MyJson.GetValue("list")
 

@@ -22,6 +22,7 @@ Public Class ucTruck
         Dim frm As frmTruckEdit = New frmTruckEdit()
         frm.id = dRow("TRUCK_ID")
         frm.ShowDialog()
+        frm.Dispose()
     End Sub
 
     Private Sub CRefreshButton1_Click(sender As Object, e As EventArgs) Handles CRefreshButton1.Click  '刷新数据   
@@ -86,6 +87,8 @@ Public Class ucTruck
             ' Accepting only after a successful update keeps failed changes pending for retry.
             ds.AcceptChanges()
             ShowNormalMsg("保存成功")
+        Else
+            ShowErrorMsg("保存失败，请检查网络和数据情况")
         End If
 
 

@@ -106,6 +106,7 @@ Public Class ucViolation
         '设置ID
         frm.id = drSelect("VIOLATION_ID").ToString
         frm.ShowDialog()
+        frm.Dispose()
 
     End Sub
 

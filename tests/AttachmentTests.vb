@@ -55,12 +55,12 @@ Public Class AttachmentTests
         Dim id = Db.Unique("V")
         Db.Exec("INSERT INTO IFM_VIOLATION (VIOLATION_ID, TRUCK_NO) VALUES (@p0, @p0)", id)
         Dim frm = Open(New frmViolationEdit With {.id = id})
-        Ui.Click(frm, "CButton2", files:={MakeFile("前照.png", 30, 20), MakeFile("说明.txt"), MakeFile("后照.bmp", 40, 25)})
+        Ui.Click(frm, "CButton2", files:={MakeFile("前照.png", 30, 20), MakeFile("说明.txt"), MakeFile("无后缀"), MakeFile("后照.bmp", 40, 25)})
         Assert.Equal({"上传完成"}, Ui.Messages)
         Dim stored = Db.Query("SELECT * FROM IFM_TRUCK_DRIVER_ATTACHMENT WHERE ITEM_ID=@p0", id).Rows.Cast(Of DataRow).ToList()
-        Assert.Equal(New HashSet(Of String) From {"前照.png", "后照.bmp", "说明.txt"}, stored.Select(Function(r) CStr(r("NAME")) & "." & CStr(r("POSTFIX"))).ToHashSet())
+        Assert.Equal(New HashSet(Of String) From {"前照.png", "后照.bmp", "说明.txt", "无后缀."}, stored.Select(Function(r) CStr(r("NAME")) & "." & CStr(r("POSTFIX"))).ToHashSet())
         Assert.All(stored, Sub(r) Assert.True(File.Exists(ServerFile(r("ATTACHMENT_ID"), r("POSTFIX")))))
-        Assert.Equal(3, Rows(frm).Count)
+        Assert.Equal(4, Rows(frm).Count)
         Assert.Equal(New Size(40, 25), Preview(frm))
         frm.Close()
     End Sub
@@ -115,12 +115,16 @@ Public Class AttachmentTests
         ClickRow(frm, "身份证")
         Ui.Click(frm, "CButton3", answer:="No")
         Assert.Equal(2, Rows(frm).Count)
+        ' An unsaved edit of the other attachment stays pending through the delete.
+        Rows(frm).First(Function(r) r("NAME") = "驾驶证")("SEQ_NO") = 7
         Ui.Click(frm, "CButton3")
         Assert.Equal({"确定要删除这个文件吗"}, Ui.Messages)
         Assert.Equal({"驾驶证"}, Rows(frm).Select(Function(r) CStr(r("NAME"))))
         Assert.Equal(0L, Db.Scalar("SELECT COUNT(*) FROM IFM_TRUCK_DRIVER_ATTACHMENT WHERE ATTACHMENT_ID=@p0", attId))
         Assert.False(File.Exists(ServerFile(attId, "png")))
         Assert.Equal(Size.Empty, Preview(frm))
+        Ui.Click(frm, "CSaveButton1")
+        Assert.Equal(7, Db.Scalar("SELECT SEQ_NO FROM IFM_TRUCK_DRIVER_ATTACHMENT WHERE ITEM_ID=@p0", id))
         frm.Close()
     End Sub
 
@@ -138,6 +142,10 @@ Public Class AttachmentTests
             Assert.Equal("报告.txt", File.ReadAllText(Path.Combine(folder, "报告.txt")))
             Assert.StartsWith("附件已下载到", Ui.Messages.Single())
             Assert.Equal(folder, Path.GetFullPath(Ui.Messages.Single().Substring(6)))
+            File.Delete(ServerFile(Rows(frm).First(Function(r) r("NAME") = "报告")("ATTACHMENT_ID"), "txt"))
+            Ui.Click(frm, "CButton5")
+            Assert.Equal(folder, Path.GetFullPath(Ui.Messages.Single().Substring(Ui.Messages.Single().IndexOf("到") + 1)))
+            Assert.StartsWith("有附件下载失败", Ui.Messages.Single())
         Finally
             If Directory.Exists(folder) Then Directory.Delete(folder, True)
         End Try

@@ -168,14 +168,14 @@ Public Class OcrTests
     End Sub
 
     <Fact>
-    Public Sub UnreadableDateStopsAfterTheFieldsBeforeIt()
+    Public Sub UnreadableDateWritesNothing()
         Dim id = NewTruck()
         Dim lines = FrontPage.Select(Function(l) If(l.StartsWith("注册日期"), "注册日期:2015-03-12", l)).ToArray()
         Dim att = Attach(id, Png(lines))
         Using f = Open(New frmTruckEdit(), id)
             Recognise(f, att, "miZhu")
             Assert.Equal("识别失败，请确认图片为行驶证主页，且图片清晰。", Ui.Messages(1))
-            Assert.Equal({"LVIN1234567890", ""}, {Shown(f, "CT_VIN"), Shown(f, "CT_BUY_DATE")})
+            Assert.Equal({"", ""}, {Shown(f, "CT_VIN"), Shown(f, "CT_BUY_DATE")})
         End Using
     End Sub
 
