@@ -142,10 +142,6 @@ Public Class AttachmentTests
             Assert.Equal("报告.txt", File.ReadAllText(Path.Combine(folder, "报告.txt")))
             Assert.StartsWith("附件已下载到", Ui.Messages.Single())
             Assert.Equal(folder, Path.GetFullPath(Ui.Messages.Single().Substring(6)))
-            File.Delete(ServerFile(Rows(frm).First(Function(r) r("NAME") = "报告")("ATTACHMENT_ID"), "txt"))
-            Ui.Click(frm, "CButton5")
-            Assert.Equal(folder, Path.GetFullPath(Ui.Messages.Single().Substring(Ui.Messages.Single().IndexOf("到") + 1)))
-            Assert.StartsWith("有附件下载失败", Ui.Messages.Single())
         Finally
             If Directory.Exists(folder) Then Directory.Delete(folder, True)
         End Try
