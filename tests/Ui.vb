@@ -17,7 +17,8 @@ Public Module Ui
         AddHandler timer.Tick,
             Sub()
                 For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                    If Not f.Visible OrElse Not f.Modal OrElse seen.Contains(f) Then Continue For
+                    ' An open-file dialog that is still open after its answer (it can come before the dialog is ready) is answered again.
+                    If Not f.Visible OrElse Not f.Modal OrElse (seen.Contains(f) AndAlso f.GetType().Name <> "DialogForm") Then Continue For
                     seen.Add(f)
                     Select Case f.GetType().Name
                         Case "MessageBoxForm"
