@@ -25,7 +25,7 @@ Public Class frmDriverEdit
     ''' getAtt must run before the row check below, or dsAtt is still Nothing; the first row shown
     ''' has the lowest seq_no.
     ''' </summary>
-    Private Sub frmCTvin_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmDriverEdit_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         grdList2.InitGrid()
         grdList3.InitGrid()
         getData()

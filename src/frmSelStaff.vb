@@ -1,6 +1,6 @@
 Public Class frmSelStaff
     Public dt As DataTable
-    Private Sub frmOfficeEdit_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmSelStaff_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Caller must set dt before the form loads; ticks write 1 or 0 into its SEL column.
         grdList.DataSource = dt
     End Sub

@@ -7,7 +7,7 @@ Imports System.Drawing.Imaging
 Partial Public Class frmTruckEdit
     Inherits TMS.GUI.Control.CBaseForm
 
-    Private Sub frmCTvin_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmTruckEdit_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         grdList2.InitGrid()
         getData()
         getAtt()

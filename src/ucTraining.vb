@@ -7,7 +7,7 @@ Public Class ucTraining
     Inherits CUserControl
     Dim ds As DataSet
 
-    Private Sub ucAccident_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub ucTraining_Load(sender As Object, e As EventArgs) Handles Me.Load
         InitSearchPanel("培训记录", FlowLayoutPanel1)
         LoadData()
     End Sub

@@ -10,7 +10,7 @@ Imports QUANEREL.Common
 Public Class ucViolation
     Dim ds As DataSet
 
-    Private Sub ucAccident_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub ucViolation_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         CommonHelper.InitSearchPanel("违章记录", Me.FlowLayoutPanel1)
 
         Dim cmb As TMS.GUI.Control.ucSearchEditDropDown
