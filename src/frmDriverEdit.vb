@@ -66,7 +66,7 @@ Public Class frmDriverEdit
     End Sub
 
     Private Sub CButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CButton2.Click
-        Dim b As Boolean = True
+        Dim allOK As Boolean = True
         Dim attId As String = ""
         Dim postfix As String = "'"
 
@@ -79,26 +79,26 @@ Public Class frmDriverEdit
             For Each i In openFileDialog.FileNames
                 Dim fileName As String = Path.GetFileName(i)
                 attId = TMS.GUI.LogixConnector.UIProxy.GetPKID()
-                Dim scriptName As String = Path.GetFileNameWithoutExtension(fileName)
+                Dim baseName As String = Path.GetFileNameWithoutExtension(fileName)
                 postfix = Path.GetExtension(fileName).TrimStart("."c)
 
-                ' The row is inserted only after the upload returns True; a failure clears b but
+                ' The row is inserted only after the upload returns True; a failure clears allOK but
                 ' the loop goes on with the remaining files.
                 If TMS.GUI.LogixConnector.UIProxy.UploadFile(i, "\Attachment\" & attId & "." & postfix) Then
-                    If TMS.GUI.LogixConnector.UIProxy.ExecuteNonQuerySQL("CommonBiz", "ExeSql", New Object() {"insert into IFM_TRUCK_DRIVER_ATTACHMENT (ATTACHMENT_ID,ITEM_ID,NAME,POSTFIX) values('" & attId & "','" & sqlText(id) & "','" & sqlText(scriptName) & "','" & sqlText(postfix) & "')"}) Then
+                    If TMS.GUI.LogixConnector.UIProxy.ExecuteNonQuerySQL("CommonBiz", "ExeSql", New Object() {"insert into IFM_TRUCK_DRIVER_ATTACHMENT (ATTACHMENT_ID,ITEM_ID,NAME,POSTFIX) values('" & attId & "','" & sqlText(id) & "','" & sqlText(baseName) & "','" & sqlText(postfix) & "')"}) Then
 
                     Else
-                        b = False
+                        allOK = False
                     End If
                 Else
-                    b = False
+                    allOK = False
                 End If
 
             Next
 
-            ' b stays True only if every file succeeded; the preview then shows the last file of
+            ' allOK stays True only if every file succeeded; the preview then shows the last file of
             ' the selection.
-            If b Then
+            If allOK Then
                 MessageBox.Show("上传完成", "提示", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 getAtt()
                 preview(attId, postfix)
@@ -208,8 +208,8 @@ Public Class frmDriverEdit
         Dim attId As String = CStr(oldRow("ATTACHMENT_ID"))
         Dim openFileDialog As OpenFileDialog = New OpenFileDialog
         If openFileDialog.ShowDialog() = DialogResult.OK Then
-            Dim scriptName As String = Path.GetFileName(openFileDialog.FileName)
-            Dim postfix As String = Path.GetExtension(scriptName).TrimStart("."c)
+            Dim selectedName As String = Path.GetFileName(openFileDialog.FileName)
+            Dim postfix As String = Path.GetExtension(selectedName).TrimStart("."c)
 
             If TMS.GUI.LogixConnector.UIProxy.UploadFile(openFileDialog.FileName, "\Attachment\" & attId & "." & postfix) Then
 
@@ -270,19 +270,19 @@ Public Class frmDriverEdit
         ' The late-bound shell object supplies the current user's desktop path.
         wsh = CreateObject("WScript.Shell")
         Dim desktop As String = wsh.SpecialFolders("Desktop")
-        Dim targerFolder As String = desktop & "\司机附件_" & ds.Tables("S_DRIVER").Rows(0)("DRIVER_NAME")
-        If Not Directory.Exists(targerFolder) Then
-            Directory.CreateDirectory(targerFolder)
+        Dim targetFolder As String = desktop & "\司机附件_" & ds.Tables("S_DRIVER").Rows(0)("DRIVER_NAME")
+        If Not Directory.Exists(targetFolder) Then
+            Directory.CreateDirectory(targetFolder)
         End If
 
-        Dim b As Boolean = True
+        Dim allOK As Boolean = True
         For Each row As DataRow In dsAtt.Tables("IFM_TRUCK_DRIVER_ATTACHMENT").Rows
             ' Rows without POSTFIX have no stored file.
             If row("POSTFIX").ToString() = "" Then
                 Continue For
             End If
 
-            Dim attId As String = row("ATTACHMENT_ID").ToString() & "." & row("POSTFIX").ToString()
+            Dim attFile As String = row("ATTACHMENT_ID").ToString() & "." & row("POSTFIX").ToString()
             Dim fileName As String = ""
             ' SEQ_NO keeps the files in order and apart when names repeat, e.g. SEQ_NO 4, NAME
             ' 驾驶员驾驶证, POSTFIX jpg gives "4.驾驶员驾驶证.jpg".
@@ -292,10 +292,10 @@ Public Class frmDriverEdit
                 fileName = row("SEQ_NO").ToString & "." & row("NAME").ToString & "." & row("POSTFIX").ToString()
             End If
 
-            If Not TMS.GUI.LogixConnector.UIProxy.DownloadFile("\Attachment\" & attId, targerFolder & "\" & fileName) Then b = False
+            If Not TMS.GUI.LogixConnector.UIProxy.DownloadFile("\Attachment\" & attFile, targetFolder & "\" & fileName) Then allOK = False
         Next
 
-        MessageBox.Show(If(b, "附件已下载到", "有附件下载失败，其余已下载到") & targerFolder)
+        MessageBox.Show(If(allOK, "附件已下载到", "有附件下载失败，其余已下载到") & targetFolder)
     End Sub
 
     Private Sub DropDownButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DropDownButton1.Click
@@ -314,10 +314,10 @@ Public Class frmDriverEdit
             Exit Sub
         End If
 
-        Dim attId As String = oldRow("ATTACHMENT_ID").ToString() & "." & oldRow("POSTFIX").ToString()
+        Dim attFile As String = oldRow("ATTACHMENT_ID").ToString() & "." & oldRow("POSTFIX").ToString()
 
         ' The image must end up in Temp, because PicToBase64 reads only from there.
-        If File.Exists(Application.StartupPath & "\Temp\" & attId) OrElse TMS.GUI.LogixConnector.UIProxy.DownloadFile("\Attachment\" & attId, Application.StartupPath & "\Temp\" & attId) Then
+        If File.Exists(Application.StartupPath & "\Temp\" & attFile) OrElse TMS.GUI.LogixConnector.UIProxy.DownloadFile("\Attachment\" & attFile, Application.StartupPath & "\Temp\" & attFile) Then
 
             Try
                 ' client_id 为官网获取的AK，
@@ -336,7 +336,7 @@ Public Class frmDriverEdit
 
                 'image为下面提到的POST请求body 里面，根据POST网页需要进行urlencode转码
 
-                Dim picBase64 As String = PicToBase64(attId)
+                Dim picBase64 As String = PicToBase64(attFile)
                 ' Base64 text contains '+', '/' and '=', which a form-encoded body would alter, so
                 ' it is URL-encoded before "image=" is prefixed.
                 Dim image As String = System.Web.HttpUtility.UrlEncode(picBase64)
@@ -361,7 +361,7 @@ Public Class frmDriverEdit
                 Dim vCountry As String = o("国籍")("words").ToString()
                 Dim vType As String = o("准驾车型")("words").ToString()
                 Dim vSex As String = o("性别")("words").ToString()
-                Dim vUint As String = o("发证单位")("words").ToString()
+                Dim vUnit As String = o("发证单位")("words").ToString()
                 Dim vDate As String = o("有效期限")("words").ToString()
                 Dim vTo As String = o("至")("words").ToString()
 
@@ -373,7 +373,7 @@ Public Class frmDriverEdit
                                         & "国籍: " & vCountry & vbCrLf _
                                         & "准驾车型: " & vType & vbCrLf _
                                         & "性别: " & vSex & vbCrLf _
-                                        & "发证单位: " & vUint & vbCrLf _
+                                        & "发证单位: " & vUnit & vbCrLf _
                                         & "有效期限: " & vDate & vbCrLf _
                                         & "至: " & vTo & vbCrLf _
                                         & vbCrLf & "是否写入？" _
@@ -403,9 +403,9 @@ Public Class frmDriverEdit
         request.ContentType = "application/x-www-form-urlencoded"
         ' ContentLength must equal the number of bytes written below, or the request fails.
         request.ContentLength = bys.Length
-        Dim my As Stream = request.GetRequestStream()
-        my.Write(bys, 0, bys.Length)
-        my.Close()
+        Dim requestStream As Stream = request.GetRequestStream()
+        requestStream.Write(bys, 0, bys.Length)
+        requestStream.Close()
         Dim response As HttpWebResponse = request.GetResponse()
         Dim MyResultStream As Stream = response.GetResponseStream()
         Dim MyStreamReader As StreamReader = New StreamReader(MyResultStream)
@@ -418,9 +418,9 @@ Public Class frmDriverEdit
         Dim FS As New FileStream(Application.StartupPath & "\Temp\" & fileName, FileMode.Open)
         ' In VB the array bound is the last index, so Length - 1 gives a buffer of exactly Length
         ' bytes.
-        Dim Bur(FS.Length - 1) As Byte
-        FS.Read(Bur, 0, FS.Length)
-        Dim Ret As String = Convert.ToBase64String(Bur)
+        Dim buffer(FS.Length - 1) As Byte
+        FS.Read(buffer, 0, FS.Length)
+        Dim Ret As String = Convert.ToBase64String(buffer)
         FS.Close()
         Return Ret
     End Function
@@ -436,9 +436,9 @@ Public Class frmDriverEdit
             Exit Sub
         End If
 
-        Dim attId As String = oldRow("ATTACHMENT_ID").ToString() & "." & oldRow("POSTFIX").ToString()
+        Dim attFile As String = oldRow("ATTACHMENT_ID").ToString() & "." & oldRow("POSTFIX").ToString()
 
-        If File.Exists(Application.StartupPath & "\Temp\" & attId) OrElse TMS.GUI.LogixConnector.UIProxy.DownloadFile("\Attachment\" & attId, Application.StartupPath & "\Temp\" & attId) Then
+        If File.Exists(Application.StartupPath & "\Temp\" & attFile) OrElse TMS.GUI.LogixConnector.UIProxy.DownloadFile("\Attachment\" & attFile, Application.StartupPath & "\Temp\" & attFile) Then
 
             Try
                 ' client_id 为官网获取的AK，
@@ -455,7 +455,7 @@ Public Class frmDriverEdit
 
                 'image为下面提到的POST请求body 里面，根据POST网页需要进行urlencode转码
 
-                Dim picBase64 As String = PicToBase64(attId)
+                Dim picBase64 As String = PicToBase64(attFile)
                 Dim image As String = System.Web.HttpUtility.UrlEncode(picBase64)
                 image = "image=" & image
 

@@ -49,7 +49,7 @@ Partial Public Class frmTruckEdit
         Dim postfix As String = "'"
         Dim opf As New OpenFileDialog
         Dim s As String
-        Dim saveId As String
+        Dim baseName As String
         opf.Multiselect = True
         If opf.ShowDialog = Windows.Forms.DialogResult.OK Then
             For Each fn As String In opf.FileNames
@@ -57,7 +57,7 @@ Partial Public Class frmTruckEdit
                 AttId = GetPKID()
                 ' The name is the text before the last dot and the postfix is the text after it.
                 ' For example, "lic.front.jpg" gives NAME "lic.front" and POSTFIX "jpg".
-                saveId = Path.GetFileNameWithoutExtension(s)
+                baseName = Path.GetFileNameWithoutExtension(s)
                 postfix = Path.GetExtension(s).TrimStart("."c)
                 ' The stored file is named by a newly generated key plus the extension, so two
                 ' uploads with the same original name do not overwrite each other.
@@ -67,7 +67,7 @@ Partial Public Class frmTruckEdit
                         "ExeSql", _
                         New Object() _
                         { _
-                            "insert into IFM_TRUCK_DRIVER_ATTACHMENT (ATTACHMENT_ID,ITEM_ID,NAME,POSTFIX) values('" & SqlLiteral(AttId) & "','" & SqlLiteral(id) & "','" & saveId.Replace("'", "''") & "','" & postfix.Replace("'", "''") & "')"}) Then
+                            "insert into IFM_TRUCK_DRIVER_ATTACHMENT (ATTACHMENT_ID,ITEM_ID,NAME,POSTFIX) values('" & SqlLiteral(AttId) & "','" & SqlLiteral(id) & "','" & baseName.Replace("'", "''") & "','" & postfix.Replace("'", "''") & "')"}) Then
                         ok = False
                     End If
                 Else

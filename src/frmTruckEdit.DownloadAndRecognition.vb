@@ -25,18 +25,18 @@ Partial Public Class frmTruckEdit
         For Each row As DataRow In dsAtt.Tables("IFM_TRUCK_DRIVER_ATTACHMENT").Rows
             ' Rows without a POSTFIX are skipped, since no stored file name can be built for them.
             If row.Item("POSTFIX").ToString <> "" Then
-                Dim s As String = row.Item("ATTACHMENT_ID").ToString & "." & row.Item("POSTFIX").ToString
-                Dim ss As String = ""
+                Dim attFile As String = row.Item("ATTACHMENT_ID").ToString & "." & row.Item("POSTFIX").ToString
+                Dim localName As String = ""
                 ' The SEQ_NO prefix keeps files in sequence order on disk. Two rows with the same
                 ' NAME and POSTFIX and no SEQ_NO map to the same target path.
                 If row.Item("SEQ_NO").ToString = "" Then
-                    ss = row.Item("NAME").ToString & "." & row.Item("POSTFIX").ToString
+                    localName = row.Item("NAME").ToString & "." & row.Item("POSTFIX").ToString
                 Else
-                    ss = row.Item("SEQ_NO").ToString & "." & row.Item("NAME").ToString & "." & row.Item("POSTFIX").ToString
+                    localName = row.Item("SEQ_NO").ToString & "." & row.Item("NAME").ToString & "." & row.Item("POSTFIX").ToString
                 End If
                 ' The server file is named ATTACHMENT_ID.POSTFIX, while the local copy gets the
                 ' readable name built above.
-                If Not UIProxy.DownloadFile("\Attachment\" & s, SpecialFolder & "\" & ss) Then ok = False
+                If Not UIProxy.DownloadFile("\Attachment\" & attFile, SpecialFolder & "\" & localName) Then ok = False
             End If
         Next
 
@@ -57,11 +57,11 @@ Partial Public Class frmTruckEdit
             Exit Sub
         End If
 
-        Dim s As String = row.Item("ATTACHMENT_ID").ToString & "." & row.Item("POSTFIX").ToString
+        Dim attFile As String = row.Item("ATTACHMENT_ID").ToString & "." & row.Item("POSTFIX").ToString
         ' A file already in Temp is reused without downloading it again. A failed download ends
         ' the handler with no message.
-        If System.IO.File.Exists(System.Windows.Forms.Application.StartupPath & "\Temp\" & s) = False Then
-            If UIProxy.DownloadFile("\Attachment\" & s, System.Windows.Forms.Application.StartupPath & "\Temp\" & s) = False Then
+        If System.IO.File.Exists(System.Windows.Forms.Application.StartupPath & "\Temp\" & attFile) = False Then
+            If UIProxy.DownloadFile("\Attachment\" & attFile, System.Windows.Forms.Application.StartupPath & "\Temp\" & attFile) = False Then
                 Exit Sub
             End If
         End If
@@ -80,7 +80,7 @@ Partial Public Class frmTruckEdit
             Dim accessToken As String = tokenJObj("access_token").ToString
 
             body = "?access_token=" & accessToken
-            Dim imgStr As String = PicToBase64(s)
+            Dim imgStr As String = PicToBase64(attFile)
             ' Base64 contains '+', '/' and '='. A form-urlencoded body would read '+' as a space
             ' and '=' as a separator, so the string is encoded first.
             Dim imgParam As String = UrlEncode(imgStr)
@@ -101,37 +101,37 @@ Partial Public Class frmTruckEdit
             Dim place As String = jObj("住址")("words").ToString
             Dim company As String = jObj("发证单位")("words").ToString
             Dim [type] As String = jObj("车辆类型")("words").ToString
-            Dim yongtu As String = jObj("使用性质")("words").ToString
-            Dim date_run As String = jObj("注册日期")("words").ToString
-            Dim date_key As String = jObj("发证日期")("words").ToString
+            Dim usage As String = jObj("使用性质")("words").ToString
+            Dim registerDate As String = jObj("注册日期")("words").ToString
+            Dim issueDate As String = jObj("发证日期")("words").ToString
             Dim brand As String = jObj("品牌型号")("words").ToString
-            Dim n As String = jObj("所有人")("words").ToString
-            Dim tnum As String = jObj("号牌号码")("words").ToString
-            Dim eg As String = jObj("发动机号码")("words").ToString
+            Dim owner As String = jObj("所有人")("words").ToString
+            Dim plateNumber As String = jObj("号牌号码")("words").ToString
+            Dim engineNo As String = jObj("发动机号码")("words").ToString
 
             Dim msg As String = "车辆识别代号: " & vin
             msg = msg & vbCrLf & "住址: " & place
             msg = msg & vbCrLf & "发证单位: " & company
             msg = msg & vbCrLf & "车辆类型: " & [type]
             msg = msg & vbCrLf & "品牌型号: " & brand
-            msg = msg & vbCrLf & "发证日期: " & date_key
-            msg = msg & vbCrLf & "所有人: " & n
-            msg = msg & vbCrLf & "号牌号码: " & tnum
-            msg = msg & vbCrLf & "使用性质: " & yongtu
-            msg = msg & vbCrLf & "发动机号码: " & eg
-            msg = msg & vbCrLf & "注册日期: " & date_run
+            msg = msg & vbCrLf & "发证日期: " & issueDate
+            msg = msg & vbCrLf & "所有人: " & owner
+            msg = msg & vbCrLf & "号牌号码: " & plateNumber
+            msg = msg & vbCrLf & "使用性质: " & usage
+            msg = msg & vbCrLf & "发动机号码: " & engineNo
+            msg = msg & vbCrLf & "注册日期: " & registerDate
             msg = msg & vbCrLf & vbCrLf & "是否写入？"
 
             ' Only Yes writes, and only into row 0 of the in-memory S_TRUCK table. This handler
             ' does not save anything.
             If MessageBox.Show(msg, "车头行驶证主页解析结果", MessageBoxButtons.YesNo) = Windows.Forms.DialogResult.Yes Then
-                Dim buyDate As Date = DateTime.ParseExact(date_run, "yyyyMMdd", Nothing)
+                Dim buyDate As Date = DateTime.ParseExact(registerDate, "yyyyMMdd", Nothing)
                 ds.Tables("S_TRUCK").Rows(0).Item("CT_VIN") = vin
                 ds.Tables("S_TRUCK").Rows(0).Item("CT_TYPE") = [type]
                 ds.Tables("S_TRUCK").Rows(0).Item("CT_BRAND") = brand
-                ds.Tables("S_TRUCK").Rows(0).Item("CT_OWNER") = n
-                ds.Tables("S_TRUCK").Rows(0).Item("ENG_NO") = eg
-                ' date_run must be exactly eight digits, e.g. "20150312" gives 12 March 2015. It is
+                ds.Tables("S_TRUCK").Rows(0).Item("CT_OWNER") = owner
+                ds.Tables("S_TRUCK").Rows(0).Item("ENG_NO") = engineNo
+                ' registerDate must be exactly eight digits, e.g. "20150312" gives 12 March 2015. It is
                 ' parsed before the first write, so if it throws no column changes and the failure
                 ' message is shown.
                 ds.Tables("S_TRUCK").Rows(0).Item("CT_BUY_DATE") = buyDate
@@ -190,9 +190,9 @@ Partial Public Class frmTruckEdit
             Exit Sub
         End If
 
-        Dim s As String = row.Item("ATTACHMENT_ID").ToString & "." & row.Item("POSTFIX").ToString
-        If System.IO.File.Exists(System.Windows.Forms.Application.StartupPath & "\Temp\" & s) = False Then
-            If UIProxy.DownloadFile("\Attachment\" & s, System.Windows.Forms.Application.StartupPath & "\Temp\" & s) = False Then
+        Dim attFile As String = row.Item("ATTACHMENT_ID").ToString & "." & row.Item("POSTFIX").ToString
+        If System.IO.File.Exists(System.Windows.Forms.Application.StartupPath & "\Temp\" & attFile) = False Then
+            If UIProxy.DownloadFile("\Attachment\" & attFile, System.Windows.Forms.Application.StartupPath & "\Temp\" & attFile) = False Then
                 Exit Sub
             End If
         End If
@@ -208,7 +208,7 @@ Partial Public Class frmTruckEdit
             Dim accessToken As String = tokenJObj("access_token").ToString
 
             body = "?access_token=" & accessToken
-            Dim imgStr As String = PicToBase64(s)
+            Dim imgStr As String = PicToBase64(attFile)
             Dim imgParam As String = UrlEncode(imgStr)
 
             ' vehicle_license_side=back asks for the back page. The main-page handlers omit it and
@@ -221,49 +221,49 @@ Partial Public Class frmTruckEdit
 
             Dim jObj As Object = JsonConvert.DeserializeObject(result)
 
-            Dim con As String = jObj("检验记录")("words").ToString
-            Dim hdzl As String = jObj("核定载质量")("words").ToString
-            Dim zbzl As String = jObj("整备质量")("words").ToString
-            Dim wkcc As String = jObj("外廓尺寸")("words").ToString
-            Dim hdzr As String = jObj("核定载人数")("words").ToString
-            Dim zzl As String = jObj("总质量")("words").ToString
-            Dim rylx As String = jObj("燃油类型")("words").ToString
-            Dim zqyzzl As String = jObj("准牵引总质量")("words").ToString
-            Dim bz As String = jObj("备注")("words").ToString
-            Dim adbh As String = jObj("档案编号")("words").ToString
-            Dim tnum As String = jObj("号牌号码")("words").ToString
-            Dim ebh As String = jObj("证芯编号")("words").ToString
+            Dim inspectionRecord As String = jObj("检验记录")("words").ToString
+            Dim approvedLoad As String = jObj("核定载质量")("words").ToString
+            Dim tareMass As String = jObj("整备质量")("words").ToString
+            Dim outlineDimension As String = jObj("外廓尺寸")("words").ToString
+            Dim approvedNumber As String = jObj("核定载人数")("words").ToString
+            Dim totalMass As String = jObj("总质量")("words").ToString
+            Dim fuelType As String = jObj("燃油类型")("words").ToString
+            Dim towingMass As String = jObj("准牵引总质量")("words").ToString
+            Dim memo As String = jObj("备注")("words").ToString
+            Dim archiveNumber As String = jObj("档案编号")("words").ToString
+            Dim plateNumber As String = jObj("号牌号码")("words").ToString
+            Dim chipNumber As String = jObj("证芯编号")("words").ToString
 
-            Dim msg As String = "检验记录: " & con
-            msg = msg & vbCrLf & "核定载质量: " & hdzl
-            msg = msg & vbCrLf & "整备质量: " & zbzl
-            msg = msg & vbCrLf & "外廓尺寸: " & wkcc
-            msg = msg & vbCrLf & "核定载人数: " & hdzr
-            msg = msg & vbCrLf & "总质量: " & zzl
-            msg = msg & vbCrLf & "燃油类型: " & rylx
-            msg = msg & vbCrLf & "准牵引总质量: " & zqyzzl
-            msg = msg & vbCrLf & "备注: " & bz
-            msg = msg & vbCrLf & "档案编号: " & adbh
-            msg = msg & vbCrLf & "号牌号码: " & tnum
-            msg = msg & vbCrLf & "证芯编号: " & ebh
+            Dim msg As String = "检验记录: " & inspectionRecord
+            msg = msg & vbCrLf & "核定载质量: " & approvedLoad
+            msg = msg & vbCrLf & "整备质量: " & tareMass
+            msg = msg & vbCrLf & "外廓尺寸: " & outlineDimension
+            msg = msg & vbCrLf & "核定载人数: " & approvedNumber
+            msg = msg & vbCrLf & "总质量: " & totalMass
+            msg = msg & vbCrLf & "燃油类型: " & fuelType
+            msg = msg & vbCrLf & "准牵引总质量: " & towingMass
+            msg = msg & vbCrLf & "备注: " & memo
+            msg = msg & vbCrLf & "档案编号: " & archiveNumber
+            msg = msg & vbCrLf & "号牌号码: " & plateNumber
+            msg = msg & vbCrLf & "证芯编号: " & chipNumber
             msg = msg & vbCrLf & vbCrLf & "是否写入？"
 
             If MessageBox.Show(msg, "车头行驶证副页解析结果", MessageBoxButtons.YesNo) = Windows.Forms.DialogResult.Yes Then
-                Dim high As String = wkcc.Split("X"c)(2).Replace("mm", "")
-                Dim bfDate As Date = DateTime.ParseExact(bz, "yyyy-MM-dd", Nothing)
+                Dim high As String = outlineDimension.Split("X"c)(2).Replace("mm", "")
+                Dim bfDate As Date = DateTime.ParseExact(memo, "yyyy-MM-dd", Nothing)
                 ' Only the literal "kg" is removed, e.g. "18000kg" becomes "18000". Any other unit
                 ' text reaches the column unchanged.
-                ds.Tables("S_TRUCK").Rows(0).Item("CT_HDZZL") = hdzl.Replace("kg", "")
-                ds.Tables("S_TRUCK").Rows(0).Item("CT_ZBZL") = zbzl.Replace("kg", "")
+                ds.Tables("S_TRUCK").Rows(0).Item("CT_HDZZL") = approvedLoad.Replace("kg", "")
+                ds.Tables("S_TRUCK").Rows(0).Item("CT_ZBZL") = tareMass.Replace("kg", "")
                 ' Outer size comes as e.g. "6000X2500X3000mm" with an uppercase X. It splits into
                 ' 6000, 2500 and "3000mm", and "mm" is removed from the last part below. Fewer
                 ' than three parts throws into the Catch.
-                ds.Tables("S_TRUCK").Rows(0).Item("CT_CHANG") = wkcc.Split("X"c)(0)
-                ds.Tables("S_TRUCK").Rows(0).Item("CT_WIDTH") = wkcc.Split("X"c)(1)
+                ds.Tables("S_TRUCK").Rows(0).Item("CT_CHANG") = outlineDimension.Split("X"c)(0)
+                ds.Tables("S_TRUCK").Rows(0).Item("CT_WIDTH") = outlineDimension.Split("X"c)(1)
                 ds.Tables("S_TRUCK").Rows(0).Item("CT_HIGH") = high
-                ds.Tables("S_TRUCK").Rows(0).Item("PEP_NUM") = hdzr.Replace("人", "")
-                ds.Tables("S_TRUCK").Rows(0).Item("CT_ZZL") = zzl.Replace("kg", "")
-                ds.Tables("S_TRUCK").Rows(0).Item("CT_ZQYZZL") = zqyzzl.Replace("kg", "")
+                ds.Tables("S_TRUCK").Rows(0).Item("PEP_NUM") = approvedNumber.Replace("人", "")
+                ds.Tables("S_TRUCK").Rows(0).Item("CT_ZZL") = totalMass.Replace("kg", "")
+                ds.Tables("S_TRUCK").Rows(0).Item("CT_ZQYZZL") = towingMass.Replace("kg", "")
                 ' The remark text must be exactly yyyy-MM-dd, e.g. "2020-05-31". Any other content
                 ' throws before the first column is set.
                 ds.Tables("S_TRUCK").Rows(0).Item("CT_BF_DATE") = bfDate
@@ -283,9 +283,9 @@ Partial Public Class frmTruckEdit
             Exit Sub
         End If
 
-        Dim s As String = row.Item("ATTACHMENT_ID").ToString & "." & row.Item("POSTFIX").ToString
-        If System.IO.File.Exists(System.Windows.Forms.Application.StartupPath & "\Temp\" & s) = False Then
-            If UIProxy.DownloadFile("\Attachment\" & s, System.Windows.Forms.Application.StartupPath & "\Temp\" & s) = False Then
+        Dim attFile As String = row.Item("ATTACHMENT_ID").ToString & "." & row.Item("POSTFIX").ToString
+        If System.IO.File.Exists(System.Windows.Forms.Application.StartupPath & "\Temp\" & attFile) = False Then
+            If UIProxy.DownloadFile("\Attachment\" & attFile, System.Windows.Forms.Application.StartupPath & "\Temp\" & attFile) = False Then
                 Exit Sub
             End If
         End If
@@ -301,7 +301,7 @@ Partial Public Class frmTruckEdit
             Dim accessToken As String = tokenJObj("access_token").ToString
 
             body = "?access_token=" & accessToken
-            Dim imgStr As String = PicToBase64(s)
+            Dim imgStr As String = PicToBase64(attFile)
             Dim imgParam As String = UrlEncode(imgStr)
 
             imgParam = "image=" & imgParam
@@ -316,36 +316,36 @@ Partial Public Class frmTruckEdit
             Dim place As String = jObj("住址")("words").ToString
             Dim company As String = jObj("发证单位")("words").ToString
             Dim [type] As String = jObj("车辆类型")("words").ToString
-            Dim yongtu As String = jObj("使用性质")("words").ToString
-            Dim date_run As String = jObj("注册日期")("words").ToString
-            Dim date_key As String = jObj("发证日期")("words").ToString
+            Dim usage As String = jObj("使用性质")("words").ToString
+            Dim registerDate As String = jObj("注册日期")("words").ToString
+            Dim issueDate As String = jObj("发证日期")("words").ToString
             Dim brand As String = jObj("品牌型号")("words").ToString
-            Dim n As String = jObj("所有人")("words").ToString
-            Dim tnum As String = jObj("号牌号码")("words").ToString
-            Dim eg As String = jObj("发动机号码")("words").ToString
+            Dim owner As String = jObj("所有人")("words").ToString
+            Dim plateNumber As String = jObj("号牌号码")("words").ToString
+            Dim engineNo As String = jObj("发动机号码")("words").ToString
 
             Dim msg As String = "车辆识别代号: " & vin
             msg = msg & vbCrLf & "住址: " & place
             msg = msg & vbCrLf & "发证单位: " & company
             msg = msg & vbCrLf & "车辆类型: " & [type]
             msg = msg & vbCrLf & "品牌型号: " & brand
-            msg = msg & vbCrLf & "发证日期: " & date_key
-            msg = msg & vbCrLf & "所有人: " & n
-            msg = msg & vbCrLf & "号牌号码: " & tnum
-            msg = msg & vbCrLf & "使用性质: " & yongtu
-            msg = msg & vbCrLf & "发动机号码: " & eg
-            msg = msg & vbCrLf & "注册日期: " & date_run
+            msg = msg & vbCrLf & "发证日期: " & issueDate
+            msg = msg & vbCrLf & "所有人: " & owner
+            msg = msg & vbCrLf & "号牌号码: " & plateNumber
+            msg = msg & vbCrLf & "使用性质: " & usage
+            msg = msg & vbCrLf & "发动机号码: " & engineNo
+            msg = msg & vbCrLf & "注册日期: " & registerDate
             msg = msg & vbCrLf & vbCrLf & "是否写入？"
 
             If MessageBox.Show(msg, "挂车行驶证主页解析结果", MessageBoxButtons.YesNo) = Windows.Forms.DialogResult.Yes Then
-                Dim buyDate As Date = DateTime.ParseExact(date_run, "yyyyMMdd", Nothing)
+                Dim buyDate As Date = DateTime.ParseExact(registerDate, "yyyyMMdd", Nothing)
                 ds.Tables("S_TRUCK").Rows(0).Item("GUA_VIN") = vin
                 ds.Tables("S_TRUCK").Rows(0).Item("GUA_TYPE") = [type]
                 ds.Tables("S_TRUCK").Rows(0).Item("GUA_BRAND") = brand
-                ds.Tables("S_TRUCK").Rows(0).Item("GUA_OWNER") = n
+                ds.Tables("S_TRUCK").Rows(0).Item("GUA_OWNER") = owner
                 ' Unlike the tractor front page, the trailer front page also writes the plate
                 ' number, into TRUCK_NO_G.
-                ds.Tables("S_TRUCK").Rows(0).Item("TRUCK_NO_G") = tnum
+                ds.Tables("S_TRUCK").Rows(0).Item("TRUCK_NO_G") = plateNumber
                 ds.Tables("S_TRUCK").Rows(0).Item("GUA_BUY_DATE") = buyDate
             End If
         Catch ex As Exception

@@ -27,7 +27,7 @@ Partial Public Class frmTruckEdit
         Try
 
             Dim param As String = "?grant_type=client_credentials&client_id=" + apiKey + "&client_secret=" + secretKey
-            Dim resultStr As String = postWebRequest(CType(tokenUrl + param, String), "")
+            Dim resultStr As String = postWebRequest(tokenUrl + param, "")
             Dim resultObj As Object
             resultObj = JsonConvert.DeserializeObject(resultStr)
 
@@ -40,7 +40,7 @@ Partial Public Class frmTruckEdit
             Dim bodyStr As String = HttpUtility.UrlEncode(retBase64)
             bodyStr = "vehicle_license_side=back&image=" + bodyStr
 
-            resultStr = postWebRequest(CType(Me.vehicleLicenseUrl + param, String), bodyStr)
+            resultStr = postWebRequest(Me.vehicleLicenseUrl + param, bodyStr)
             resultObj = JsonConvert.DeserializeObject(resultStr)
 
             Dim word As String = resultObj("words_result").ToString()
@@ -62,9 +62,9 @@ Partial Public Class frmTruckEdit
             '总质量
             Dim totalMass As String = resultObj("总质量")("words").ToString()
             '燃油类型
-            Dim fuleType As String = resultObj("燃油类型")("words").ToString()
+            Dim fuelType As String = resultObj("燃油类型")("words").ToString()
             '准牵引总质量
-            Dim zqyzzl As String = resultObj("准牵引总质量")("words").ToString()
+            Dim towingMass As String = resultObj("准牵引总质量")("words").ToString()
             '备注
             Dim memo As String = resultObj("备注")("words").ToString()
             '档案编号
@@ -77,7 +77,7 @@ Partial Public Class frmTruckEdit
             If MessageBox.Show("检验记录: " + inspectionRecord + "" + _
                         vbCrLf + "核定载质量: " + approvedLoad + vbCrLf + "整备质量: " + tareMass + vbCrLf + "外廓尺寸: " + outlineDimension + "" + _
                         vbCrLf + "核定载人数: " + approvedNumber + vbCrLf + "总质量: " + totalMass + "" + _
-                        vbCrLf + "燃油类型: " + fuleType + vbCrLf + "准牵引总质量: " + zqyzzl + "" + _
+                        vbCrLf + "燃油类型: " + fuelType + vbCrLf + "准牵引总质量: " + towingMass + "" + _
                         vbCrLf + "备注: " + memo + vbCrLf + "档案编号: " + archiveNumber + "" + _
                         vbCrLf + "号牌号码: " + plateNumber + vbCrLf + "证芯编号: " + chipNumber + "" + vbCrLf + vbCrLf + "是否写入？", "挂车行驶证副页解析结果", MessageBoxButtons.YesNo) = Windows.Forms.DialogResult.Yes Then
                 ' Only the first S_TRUCK row is filled, and the "kg" suffix is stripped.
