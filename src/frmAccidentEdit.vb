@@ -76,7 +76,7 @@ Public Class frmAccidentEdit
                 ' The server file is named by the new attachment id. The original name is kept
                 ' only in NAME.
                 If UIProxy.UploadFile(fn, "\Attachment\" & newAttID & "." & PostFix) Then
-                    'b.写入数据库
+                    '写入数据库
                     If Not UIProxy.ExecuteNonQuerySQL("CommonBiz", "ExeSql", New Object() {"insert into IFM_TRUCK_DRIVER_ATTACHMENT (ATTACHMENT_ID,ITEM_ID,NAME,POSTFIX) values('" & newAttID & "','" & Replace(Me.id, "'", "''") & "','" & Replace(BaseFileName, "'", "''") & "','" & Replace(PostFix, "'", "''") & "')"}) Then
                         ' One failed file does not stop the loop. The user sees a single summary
                         ' message.

@@ -128,9 +128,7 @@ Public Class frmOfficeEdit
 
         Dim setting As JsonSerializerSettings = New JsonSerializerSettings()
         setting.StringEscapeHandling = StringEscapeHandling.EscapeNonAscii
-        Dim dataMarried As String = JsonConvert.SerializeObject(ds, setting)
-
-        Dim postData As String = dataMarried
+        Dim postData As String = JsonConvert.SerializeObject(ds, setting)
         Dim url As String = CommonHelper.GetGmConfig(GmConfig.baidu_api).Replace("baiduApi.php", "baodao.php") + "?fun=updateOffice"
         Dim http As HttpWebRequest = DirectCast(WebRequest.Create(url), HttpWebRequest)
         Dim byteData As Byte() = System.Text.Encoding.UTF8.GetBytes(postData)

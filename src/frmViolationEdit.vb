@@ -40,29 +40,29 @@ Public Class frmViolationEdit
         CGridControl1.DataSource = dsAtt.Tables(0)
     End Sub
     Private Sub CButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CButton2.Click
-        Dim ih_pk As String
+        Dim attId As String
         Dim done As Boolean = True
-        ih_pk = ""
+        attId = ""
 
         Dim postfix As String = "'"
 
         Dim bOpen As New OpenFileDialog
         bOpen.Multiselect = True
         If bOpen.ShowDialog = DialogResult.OK Then
-            Dim fullName, filename, fn As String
+            Dim fullName, filename, baseName As String
             For Each fullName In bOpen.FileNames
                 filename = IO.Path.GetFileName(fullName)
-                ih_pk = GetPKID()
+                attId = GetPKID()
                 ' The name is split at the last dot, so "a.b.jpg" is stored with NAME "a.b" and
                 ' POSTFIX "jpg"; a name with no dot gets an empty POSTFIX.
-                fn = IO.Path.GetFileNameWithoutExtension(filename)
+                baseName = IO.Path.GetFileNameWithoutExtension(filename)
                 postfix = IO.Path.GetExtension(filename).TrimStart("."c)
 
                 ' The server copy is named by the new ATTACHMENT_ID plus the extension, not by the
                 ' user's file name.
-                If UploadFile(fullName, "\Attachment\" & ih_pk & "." & postfix) Then  '上传文件
+                If UploadFile(fullName, "\Attachment\" & attId & "." & postfix) Then  '上传文件
 
-                    If Not ExecuteNonQuerySQL("CommonBiz", "ExeSql", New Object() {"insert into IFM_TRUCK_DRIVER_ATTACHMENT (ATTACHMENT_ID,ITEM_ID,NAME,POSTFIX) values('" & ih_pk & "','" & Replace(id, "'", "''") & "','" & Replace(fn, "'", "''") & "','" & Replace(postfix, "'", "''") & "')"}) Then
+                    If Not ExecuteNonQuerySQL("CommonBiz", "ExeSql", New Object() {"insert into IFM_TRUCK_DRIVER_ATTACHMENT (ATTACHMENT_ID,ITEM_ID,NAME,POSTFIX) values('" & attId & "','" & Replace(id, "'", "''") & "','" & Replace(baseName, "'", "''") & "','" & Replace(postfix, "'", "''") & "')"}) Then
                         done = False
                     End If
                 Else
@@ -70,12 +70,12 @@ Public Class frmViolationEdit
                 End If
             Next
 
-            ' done stays true only if every file both uploaded and got its row. ih_pk and postfix
+            ' done stays true only if every file both uploaded and got its row. attId and postfix
             ' hold the last file's values, so only that file is previewed.
             If done Then
                 MessageBox.Show("上传完成", "提示", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
                 getAtt()
-                preview(ih_pk, postfix)
+                preview(attId, postfix)
             Else
                 MessageBox.Show("上传失败", "提示", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
             End If
@@ -159,17 +159,17 @@ Public Class frmViolationEdit
         If dr Is Nothing Then Exit Sub
         ' Replacing keeps the same ATTACHMENT_ID. Only the extension may change, and it is written
         ' back to the row.
-        Dim ih_pk As String = dr.Item("ATTACHMENT_ID")
+        Dim attId As String = dr.Item("ATTACHMENT_ID")
         Dim bOpen As New OpenFileDialog
         If bOpen.ShowDialog = DialogResult.OK Then
             Dim fullName, filename, postfix As String
             fullName = bOpen.FileName
             filename = IO.Path.GetFileName(fullName)
             postfix = IO.Path.GetExtension(filename).TrimStart("."c)
-            If UploadFile(fullName, "\Attachment\" & ih_pk & "." & postfix) Then  '上传文件
+            If UploadFile(fullName, "\Attachment\" & attId & "." & postfix) Then  '上传文件
 
-                If ExecuteNonQuerySQL("CommonBiz", "ExeSql", New Object() {"update IFM_TRUCK_DRIVER_ATTACHMENT set postfix='" & Replace(postfix, "'", "''") & "' where attachment_id='" & Replace(ih_pk, "'", "''") & "'"}) Then
-                    Dim filepath As String = Application.StartupPath & "\Temp\" & ih_pk & "." & postfix
+                If ExecuteNonQuerySQL("CommonBiz", "ExeSql", New Object() {"update IFM_TRUCK_DRIVER_ATTACHMENT set postfix='" & Replace(postfix, "'", "''") & "' where attachment_id='" & Replace(attId, "'", "''") & "'"}) Then
+                    Dim filepath As String = Application.StartupPath & "\Temp\" & attId & "." & postfix
                     ' Removing the cached copy makes preview download the replacement instead of
                     ' showing the stale file.
                     If System.IO.File.Exists(filepath) Then
@@ -177,7 +177,7 @@ Public Class frmViolationEdit
                     End If
                     MessageBox.Show("替换完成", "提示", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
                     getAtt()
-                    preview(ih_pk, postfix)
+                    preview(attId, postfix)
                 Else
                     MessageBox.Show("替换失败", "提示", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
                 End If
@@ -192,25 +192,25 @@ Public Class frmViolationEdit
     Private Sub CButton5_Click(sender As System.Object, e As System.EventArgs) Handles CButton5.Click
         ' With no attachments, no folder is created.
         If dsAtt.Tables("IFM_TRUCK_DRIVER_ATTACHMENT").Rows.Count = 0 Then Exit Sub
-        Dim paths As String = CreateObject("WScript.Shell").SpecialFolders("Desktop")
+        Dim desktop As String = CreateObject("WScript.Shell").SpecialFolders("Desktop")
         ' Files go to a desktop folder named after the record's truck number.
-        Dim path As String = paths & "\违章记录附件_" & ds.Tables("IFM_VIOLATION").Rows(0).Item("TRUCK_NO")
+        Dim path As String = desktop & "\违章记录附件_" & ds.Tables("IFM_VIOLATION").Rows(0).Item("TRUCK_NO")
 
         If Not IO.Directory.Exists(path) Then IO.Directory.CreateDirectory(path)
-        Dim filename As String
+        Dim attFile As String
         Dim done As Boolean = True
         For Each dr As DataRow In dsAtt.Tables("IFM_TRUCK_DRIVER_ATTACHMENT").Rows
             If dr.Item("POSTFIX").ToString <> "" Then
-                filename = dr.Item("ATTACHMENT_ID").ToString & "." & dr.Item("POSTFIX").ToString
-                Dim fn As String = ""
+                attFile = dr.Item("ATTACHMENT_ID").ToString & "." & dr.Item("POSTFIX").ToString
+                Dim localName As String = ""
                 ' When SEQ_NO is set, it prefixes the file name, so SEQ_NO 2 with NAME "ticket"
                 ' and POSTFIX "pdf" gives "2.ticket.pdf". Rows without a POSTFIX are skipped.
                 If dr.Item("SEQ_NO").ToString = "" Then
-                    fn = dr.Item("NAME").ToString & "." & dr.Item("POSTFIX").ToString
+                    localName = dr.Item("NAME").ToString & "." & dr.Item("POSTFIX").ToString
                 Else
-                    fn = dr.Item("SEQ_NO").ToString & "." & dr.Item("NAME").ToString & "." & dr.Item("POSTFIX").ToString
+                    localName = dr.Item("SEQ_NO").ToString & "." & dr.Item("NAME").ToString & "." & dr.Item("POSTFIX").ToString
                 End If
-                If Not DownloadFile("\Attachment\" & filename, path & "\" & fn) Then done = False
+                If Not DownloadFile("\Attachment\" & attFile, path & "\" & localName) Then done = False
             End If
 
         Next

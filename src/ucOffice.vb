@@ -42,18 +42,18 @@ Public Class ucOffice
 
         ' Every object in list must carry all seven keys, because a missing key returns Nothing
         ' and its ToString throws.
-        Dim users As JArray = jo.GetValue("list")
-        For Each objUser As JObject In users
+        Dim offices As JArray = jo.GetValue("list")
+        For Each objOffice As JObject In offices
             Dim newRow = dt.NewRow
             ' Val keeps only the leading numeric part, so "12" gives 12 and a non-numeric value
             ' gives 0.
-            newRow("ID") = Val(objUser("ID").ToString)
-            newRow("GROUP_ID") = Val(objUser("GROUP_ID").ToString)
-            newRow("OFFICE_NAME") = objUser("OFFICE_NAME").ToString
-            newRow("TRANS_MGRS") = objUser("TRANS_MGRS").ToString
-            newRow("TRUCK_MGRS") = objUser("TRUCK_MGRS").ToString
-            newRow("BAIDU_COOR") = objUser("BAIDU_COOR").ToString
-            newRow("VISIBLE_RADIUS") = objUser("VISIBLE_RADIUS").ToString '可视半径
+            newRow("ID") = Val(objOffice("ID").ToString)
+            newRow("GROUP_ID") = Val(objOffice("GROUP_ID").ToString)
+            newRow("OFFICE_NAME") = objOffice("OFFICE_NAME").ToString
+            newRow("TRANS_MGRS") = objOffice("TRANS_MGRS").ToString
+            newRow("TRUCK_MGRS") = objOffice("TRUCK_MGRS").ToString
+            newRow("BAIDU_COOR") = objOffice("BAIDU_COOR").ToString
+            newRow("VISIBLE_RADIUS") = objOffice("VISIBLE_RADIUS").ToString '可视半径
 
             dt.Rows.Add(newRow)
         Next

@@ -36,9 +36,9 @@ Public Class ucQueue
         Dim responseData As String = MyReader.ReadToEnd()
         MyWebResponse.Close()
         Dim MyJson As Newtonsoft.Json.Linq.JObject = Newtonsoft.Json.JsonConvert.DeserializeObject(responseData)
-        Dim MyListM As Newtonsoft.Json.Linq.JArray = MyJson.GetValue("list")
+        Dim MyList As Newtonsoft.Json.Linq.JArray = MyJson.GetValue("list")
 
-        For Each item As Newtonsoft.Json.Linq.JObject In MyListM
+        For Each item As Newtonsoft.Json.Linq.JObject In MyList
 
             Dim typeItem As New DevExpress.XtraEditors.Controls.ImageComboBoxItem
             ' The office ID stored here is what LoadData later reads from EditValue and sends as
@@ -77,9 +77,9 @@ Public Class ucQueue
         Dim responseData As String = MyReader.ReadToEnd()
         MyWebResponse.Close()
         Dim MyJson As Newtonsoft.Json.Linq.JObject = Newtonsoft.Json.JsonConvert.DeserializeObject(responseData)
-        Dim MyListM As Newtonsoft.Json.Linq.JArray = MyJson.GetValue("list")
+        Dim MyList As Newtonsoft.Json.Linq.JArray = MyJson.GetValue("list")
 
-        For Each item As Newtonsoft.Json.Linq.JObject In MyListM
+        For Each item As Newtonsoft.Json.Linq.JObject In MyList
 
             Dim dr As DataRow = dt.NewRow
             ' Val reads only the leading number and never throws, so "7A" becomes 7 and a blank or
